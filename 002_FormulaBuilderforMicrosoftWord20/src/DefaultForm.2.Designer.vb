@@ -1,0 +1,55 @@
+Partial Class DefaultForm
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents _kryptonManager As ComponentFactory.Krypton.Toolkit.KryptonManager
+    Friend WithEvents _mainHeader As ComponentFactory.Krypton.Toolkit.KryptonHeader
+    Friend WithEvents _caGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents _fbCaFalseRadio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents _fbCaTrueRadio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents _fbGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents _fbFalseRadio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents _fbTrueRadio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents _nfGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents _nfFalseRadio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents _nfTrueRadio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents _fbNfDropButton As ComponentFactory.Krypton.Toolkit.KryptonDropButton
+    Friend WithEvents _fbDfDropButton As ComponentFactory.Krypton.Toolkit.KryptonDropButton
+    Friend WithEvents _fbNfLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _fbDfLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _nfNfDropButton As ComponentFactory.Krypton.Toolkit.KryptonDropButton
+    Friend WithEvents _nfDfDropButton As ComponentFactory.Krypton.Toolkit.KryptonDropButton
+    Friend WithEvents _nfNfLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _nfDfLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _tlGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents _tlFalseRadio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents _tlTrueRadio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents _tlNfDropButton As ComponentFactory.Krypton.Toolkit.KryptonDropButton
+    Friend WithEvents _tlDfDropButton As ComponentFactory.Krypton.Toolkit.KryptonDropButton
+    Friend WithEvents _tlNfLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _tlDfLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _captionLabel6 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _captionLabel7 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _faGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents _faFalseRadio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents _faTrueRadio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents _fbHeadingLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _fbLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _fbLabel3 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _mainPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents _numericFormatTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents _textBox1 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents _textBox2 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents _nfLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _captionLabel8 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _tlHeadingLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _faHeadingLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _tlLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _faLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _captionLabel9 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _faDropButton As ComponentFactory.Krypton.Toolkit.KryptonDropButton
+    Friend WithEvents _tlTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents _nfTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents _fbTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents _contextMenu1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+    Friend WithEvents _contextMenuItems1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+End Class
