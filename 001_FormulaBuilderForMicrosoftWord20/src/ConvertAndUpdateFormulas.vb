@@ -133,7 +133,7 @@ Module ConvertAndUpdateFormulas
             myFormLibrary.myProgressForm.Show()
 
             'If the selection is only a single table run the row recalculation procedure in the myPreCalcProcedure sub first, then revert back to this procedure
-            If ((myWord.Selection(WdInformation.wdWithInTable) = True) AndAlso (myWord.Selection.Tables.Count = 1)) Then
+            If ((myWord.Selection.Information(WdInformation.wdWithInTable) = True) AndAlso (myWord.Selection.Tables.Count = 1)) Then
                 myPreCalcProcedure()
             End If
 

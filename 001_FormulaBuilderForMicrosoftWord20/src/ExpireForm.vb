@@ -17,7 +17,7 @@ Public Class ExpireForm
             FRTFormOpened = False
 
             'dereference the type
-            FRTActiveForm = Nothing
+            myFormLibrary.FRTActiveForm = Nothing
 
             'setting form icon
             Me.Icon = My.Resources.BSLogo
@@ -46,7 +46,7 @@ Public Class ExpireForm
             FRTFormOpened = True
 
             'setting public variable to another form type
-            FRTActiveForm = Me
+            myFormLibrary.FRTActiveForm = Me
 
             'writing text to the record
             writeExpireFormMessage()

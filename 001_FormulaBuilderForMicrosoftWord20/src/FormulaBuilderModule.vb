@@ -31,7 +31,7 @@ Module FormulaBuilderModule
 
             'This first checks to see if the selection is within a table. If it is not a table then the selection is shown to be invalid. Only table cells can be referenced in the formula builder.
             'Cell to cell ranges are different from the multefields procedure. Multifields are solely used for multifield formulas
-            If myWord.Selection.Range(WdInformation.wdWithInTable) = False Then
+            If myWord.Selection.Range.Information(WdInformation.wdWithInTable) = False Then
                 CellInTableErrorMessage()
                 Exit Sub
             End If
@@ -144,7 +144,7 @@ Module FormulaBuilderModule
             Dim mySelectionCount As Integer
 
             'Making sure the fungtion skips this procedure if any of these are true
-            If myWord.Selection.Range(WdInformation.wdWithInTable) = False Then
+            If myWord.Selection.Range.Information(WdInformation.wdWithInTable) = False Then
                 CellInTableErrorMessage()
                 Exit Sub
             End If
@@ -185,7 +185,7 @@ Module FormulaBuilderModule
             Dim myBlank As String
 
             ' Outside a table nothing happens and no message is shown.
-            If myWord.Selection.Range(WdInformation.wdWithInTable) = True Then
+            If myWord.Selection.Range.Information(WdInformation.wdWithInTable) = True Then
                 Dim myReturnTarget As Range
                 myReturnTarget = myWord.Selection.Range
                 CellAddress()

@@ -42,7 +42,7 @@ Public Module MenuAction
                 ' A selection inside one table cell is widened to the whole cell. The conversion
                 ' is called with no range, so the current selection is the only scope it gets, and
                 ' the widening has to happen before the call.
-                If myApplication.Selection(Word.WdInformation.wdWithInTable) = True Then
+                If myApplication.Selection.Information(Word.WdInformation.wdWithInTable) = True Then
                     If myApplication.Selection.Range.Cells.Count = 1 Then myApplication.Selection.Range.Cells(1).Select()
                 End If
                 ConvertAndUpdateFormulas.ConvertFieldFormulasToTextMultiFields()
@@ -63,7 +63,7 @@ Public Module MenuAction
             Dim mySelection1 As Word.Range = myApplication.Selection.Range
             ' Outside a table, CursorInCellTest handles the message and the action stops before
             ' any prompt or selection change.
-            If myApplication.Selection(Word.WdInformation.wdWithInTable) = False Then
+            If myApplication.Selection.Information(Word.WdInformation.wdWithInTable) = False Then
                 CopyPasteFormulas.CursorInCellTest()
                 Exit Sub
             End If
@@ -98,7 +98,7 @@ Public Module MenuAction
         Try
             Dim mySelection1 As Word.Range
             mySelection1 = myApplication.Selection.Range
-            If myApplication.Selection(Word.WdInformation.wdWithInTable) = False Then
+            If myApplication.Selection.Information(Word.WdInformation.wdWithInTable) = False Then
                 CopyPasteFormulas.CursorInCellTest()
                 Exit Sub
             End If
@@ -133,7 +133,7 @@ Public Module MenuAction
         Try
             Dim mySelection1 As Word.Range
             mySelection1 = myApplication.Selection.Range
-            If myApplication.Selection(Word.WdInformation.wdWithInTable) = False Then
+            If myApplication.Selection.Information(Word.WdInformation.wdWithInTable) = False Then
                 CopyPasteFormulas.CursorInCellTest()
                 Exit Sub
             End If
@@ -168,7 +168,7 @@ Public Module MenuAction
         Try
             Dim mySelection1 As Word.Range
             mySelection1 = myApplication.Selection.Range
-            If myApplication.Selection(Word.WdInformation.wdWithInTable) = False Then
+            If myApplication.Selection.Information(Word.WdInformation.wdWithInTable) = False Then
                 CopyPasteFormulas.CursorInCellTest()
                 Exit Sub
             End If
@@ -492,10 +492,10 @@ Public Module MenuAction
                 ' The comparison is exact and case-sensitive. Any other edition name opens
                 ' FBDefaultForm. Both forms are later found through myDefaultForm.
                 If myEditionName = "Accounting Edition" Then
-                    Dim thisform As New DefaultForm
+                    Dim thisform As Object = CreateObject("Formula_Builder_for_Microsoft_Word_2003.DefaultForm")
                     thisform.Show()
                 Else
-                    Dim thisform As New FBDefaultForm
+                    Dim thisform As Object = CreateObject("Formula_Builder_for_Microsoft_Word_2003.FBDefaultForm")
                     thisform.Show()
                 End If
             Else
@@ -621,7 +621,7 @@ Public Class myFormLibrary
     ''' end when the builder is shown.
     ''' </summary>
     Public Shared myFBFormulaWindow As TextBox
-    Public Shared myProgressForm As Form
+    Public Shared myProgressForm As ProgressForm
     Public Shared myProgressBar As ProgressBar
     Public Shared myInsertWarning As Form
     Public Shared myRecalcForm As Form

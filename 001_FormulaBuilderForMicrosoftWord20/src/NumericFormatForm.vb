@@ -208,7 +208,7 @@ Public Class NumericFormatForm
                     ' a length of 2 means an empty cell. Its slot stores "" so that undo clears it
                     ' again.
                     If myDataStringLength <> 2 Then
-                        NumFormatArray(x) = Left(myDataString, myDataStringLength - 2)
+                        NumFormatArray(x) = Strings.Left(myDataString, myDataStringLength - 2)
                         RowArray(x) = j
                         ColumnArray(x) = i
                         ' A cell that already holds one field is re-formatted from its field code,
@@ -220,7 +220,7 @@ Public Class NumericFormatForm
                             ' switch, e.g. =12.5 \# "0.00" gives =12.5.
                             myEqualPos = InStr(NumFormatArray(x), "\")
                             If myEqualPos > 0 Then
-                                myBookMarkName = Trim(Left(NumFormatArray(x), (myEqualPos - 1)))
+                                myBookMarkName = Trim(Strings.Left(NumFormatArray(x), (myEqualPos - 1)))
                             Else
                                 myBookMarkName = NumFormatArray(x)
                             End If
@@ -270,7 +270,7 @@ Public Class NumericFormatForm
         Try
             ' Callers pass only cell text longer than the end-of-cell pair. This strips the pair
             ' for the failure list and for CreateNewField.
-            myCellTextString = Left(myCellRangeText, Len(myCellRangeText) - 2)
+            myCellTextString = Strings.Left(myCellRangeText, Len(myCellRangeText) - 2)
             Length = Len(myCellRangeText)
             myCellCount = 0
             myRemainingChars = 0
@@ -304,7 +304,7 @@ Public Class NumericFormatForm
             ' becomes 12.
             If myRemainingChars > 3 Then
                 Call DetermineCellAddress()
-                myNumNoBookMark = myNumNoBookMark & vbCr & myCellAddress & " - " & Left(myCellTextString, 18)
+                myNumNoBookMark = myNumNoBookMark & vbCr & myCellAddress & " - " & Strings.Left(myCellTextString, 18)
                 myDataNotNumeric = True
                 myRemainingChars = 0
                 Exit Sub
@@ -333,7 +333,7 @@ Public Class NumericFormatForm
                 CreateNewField(myCellValue, myCellTextString)
             Else
                 Call DetermineCellAddress()
-                myNumNoBookMark = myNumNoBookMark & vbCr & myCellAddress & " - " & Left(myCellTextString, 18)
+                myNumNoBookMark = myNumNoBookMark & vbCr & myCellAddress & " - " & Strings.Left(myCellTextString, 18)
                 myDataNotNumeric = True
             End If
         Catch ex As Exception
@@ -466,7 +466,7 @@ Public Class NumericFormatForm
                     Call OtherMacros.PreserveBookMark()
                 ElseIf mySlashPos > 0 Then
                     myApplication.Selection.Range.Text = ""
-                    myString = Trim(Left(NumFormatArray(I), _
+                    myString = Trim(Strings.Left(NumFormatArray(I), _
                                 mySlashPos - 1))
                     ' Mid from two past the backslash skips the backslash and the switch letter.
                     ' Quotes are then removed, so =12.5 \# "0.00" gives the picture 0.00.

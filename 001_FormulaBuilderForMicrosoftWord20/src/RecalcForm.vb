@@ -34,10 +34,10 @@ Public Class RecalcForm
 
         'Clear the active form property so users aren't unknowingly
         'returned to a form that is no longer desired
-        FRTActiveForm = Nothing
+        myFormLibrary.FRTActiveForm = Nothing
 
         'Clear the module variable
-        myRecalcForm = Nothing
+        myFormLibrary.myRecalcForm = Nothing
 
     End Sub
 
@@ -46,7 +46,7 @@ Public Class RecalcForm
         ' flagged as open.
         Try
             'Assign this form to the module variable
-            myRecalcForm = Me
+            myFormLibrary.myRecalcForm = Me
 
             'Set the form icon
             Me.Icon = My.Resources.BSLogo
@@ -55,7 +55,7 @@ Public Class RecalcForm
             MenuAction.FRTFormOpened = True
 
             'Set the active form property
-            FRTActiveForm = Me
+            myFormLibrary.FRTActiveForm = Me
 
             'If something is selected, enable the RecalcSelection button
             'so the user can run a Recalc on their selection

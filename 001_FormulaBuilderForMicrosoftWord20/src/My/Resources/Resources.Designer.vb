@@ -86,6 +86,16 @@ Namespace My.Resources
         End Property
         
         '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Icon.
+        '''</summary>
+        Friend ReadOnly Property CymeTix() As System.Drawing.Icon
+            Get
+                Dim obj As Object = ResourceManager.GetObject("CymeTix", resourceCulture)
+                Return CType(obj,System.Drawing.Icon)
+            End Get
+        End Property
+        
+        '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
         Friend ReadOnly Property Buy_Large() As System.Drawing.Bitmap
