@@ -5,32 +5,6 @@
 Public Class IniFile
     Private myIniFileName As String
 
-    ' API functions
-    Private Declare Ansi Function GetPrivateProfileString Lib "kernel32.dll" Alias _
-    "GetPrivateProfileStringA" (ByVal lpApplicationName As String, _
-    ByVal lpKeyName As String, ByVal lpDefault As String, _
-    ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal _
-    lpFileName As String) As Integer
-
-    Private Declare Ansi Function WritePrivateProfileString Lib "kernel32.dll" Alias _
-       "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal _
-         lpKeyName As String, ByVal lpString As String, ByVal lpFileName As _
-         String) As Integer
-
-    Private Declare Ansi Function GetPrivateProfileInt Lib "kernel32.dll" Alias _
-      "GetPrivateProfileIntA" (ByVal lpApplicationName As String, ByVal _
-       lpKeyName As String, ByVal nDefault As Integer, ByVal _
-       lpFileName As String) As Integer
-
-    ''' <summary>
-    ''' This uses the same entry point as WritePrivateProfileStringA, with integer parameters so
-    ''' that zeros pass NULL. All-NULL arguments make Windows flush its cached copy of the file.
-    ''' </summary>
-    Private Declare Ansi Function FlushPrivateProfileString Lib "kernel32.dll" Alias _
-       "WritePrivateProfileStringA" (ByVal lpApplicationName As Integer, _
-         ByVal lpKeyName As Integer, ByVal lpString As Integer, ByVal _
-         lpFileName As String) As Integer
-
     Public Sub New(ByVal Filename As String)
         myIniFileName = Filename
     End Sub
