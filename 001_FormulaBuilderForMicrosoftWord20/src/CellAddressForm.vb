@@ -99,6 +99,30 @@ Public Class CellAddressForm
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Sets myTableBookmarkName to the name of a bookmark covering the whole table that holds the
+    ''' selection (a Table Link name), and SameTableBMExist to True when there is one. Shared, so
+    ''' that TableLinkForm finds a table's name the same way.
+    ''' </summary>
+    Friend Shared Sub DetermineTableBMName()
+        Dim myApp As Microsoft.Office.Interop.Word.Application = Globals.ThisAddIn.Application
+        Try
+            myTableBookmarkName = Nothing
+            SameTableBMExist = False
+            Dim myTableRange As Microsoft.Office.Interop.Word.Range = myApp.Selection.Tables(1).Range
+            For Each myBookmark As Microsoft.Office.Interop.Word.Bookmark In myApp.ActiveDocument.Bookmarks
+                If myTableRange.InRange(myBookmark.Range) Then
+                    myTableBookmarkName = myBookmark.Name
+                    SameTableBMExist = True
+                    Exit For
+                End If
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            myApp.ScreenUpdating = True
+        End Try
+    End Sub
+
     Private Sub KryptonPanelMouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonPanel.MouseEnter
         ' The mouse handlers all hand focus back to Word so that hovering over this window does
         ' not take it.

@@ -66,6 +66,73 @@ Public Class FormulaBuilderForm
         AddHandler DeleteBookmarkButton.Click, AddressOf DeleteBookmarkButton_Click
     End Sub
 
+    Private Sub FormulaBuilderForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Try
+            ' These registrations are cleared in FormClosed, so keep the two lists in step.
+            myFormLibrary.myFormulaBuilderForm = Me
+            myFormLibrary.myFBFormulaWindow = FormulaWindowTextBox.TextBox
+            MenuAction.FRTFormOpened = True
+            myFormLibrary.FRTActiveForm = Me
+            Me.Icon = My.Resources.BSLogo
+            ' Word's formula functions. A click inserts the bare name (see myFunctionListBox_Click).
+            For Each myFunction As String In New String() {"ABS", "AND", "AVERAGE", "COUNT", "DEFINED", "FALSE", "IF", "INT", "MAX", "MIN", "MOD", "NOT", "OR", "PRODUCT", "ROUND", "SIGN", "SUM", "TRUE"}
+                FunctionListBox.Items.Add(myFunction)
+            Next
+            ' The Handles clauses of the two list handlers are on these fields, so the Krypton
+            ' lists' own ListBoxes are put behind them.
+            myFunctionListBox = FunctionListBox.ListBox
+            myBookmarkListBox = BookmarkListBox.ListBox
+            ' When FB_Q1 is set, the format last used (saved by EnterButton_Click) is loaded;
+            ' otherwise the _FB settings are used.
+            If My.Settings.FB_Q1 Then
+                DecimalsComboBox.Text = My.Settings.DecimalSetting
+                NumFormatComboBox1.Text = My.Settings.NumericFormat1
+                NumericFormatString.Text = My.Settings.NumericString
+            Else
+                DecimalsComboBox.Text = My.Settings.DecimalSetting_FB
+                NumFormatComboBox1.Text = My.Settings.NumericFormat_FB
+                NumericFormatString.Text = My.Settings.NumericString_FB
+            End If
+            If NumFormatComboBox1.Text = "Custom" Then
+                DecimalsComboBox.Visible = False
+                DecimalsLabel.Visible = False
+                NumericFormatString.Enabled = True
+            Else
+                DecimalsComboBox.Visible = True
+                DecimalsLabel.Visible = True
+                NumericFormatString.Enabled = False
+            End If
+            FormulaWindowTextBox.Text = "="
+            ' The form opens on the function list (bookmarkToggle starts True).
+            ShowBookmarks()
+            RefreshBookmarks()
+            ' StartTimer1 takes no parameters; relaxed delegate conversion accepts it.
+            AddHandler Timer1.Tick, AddressOf StartTimer1
+            HelpProvider1.HelpNamespace = sProgramDir & "\" & myHelpFile
+            HelpProvider1.SetHelpNavigator(Me, HelpNavigator.Topic)
+            HelpProvider1.SetHelpKeyword(Me, "formulabuilder.html")
+            KryptonManager.GlobalPaletteMode = My.Settings.FormAppearance
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            fbApp.ScreenUpdating = True
+        End Try
+    End Sub
+
+    Private Sub FormulaBuilderForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Try
+            Timer1.Enabled = False
+            ' Any shading still on from ShadeSelectedCell is put back before the form goes.
+            GetFocusBAC()
+            MenuAction.FRTFormOpened = False
+            myFormLibrary.FRTActiveForm = Nothing
+            myFormLibrary.myFormulaBuilderForm = Nothing
+            myFormLibrary.myFBFormulaWindow = Nothing
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            fbApp.ScreenUpdating = True
+        End Try
+    End Sub
+
     Private Sub DOUBLECLICK_TO_ADD_BOOKMARK_TO_FWindow(ByVal Sel As Selection, ByRef Cancel As Boolean)
         Try
             ' The double-click is ignored when the FB_Q1 setting is off or the selection is
@@ -951,6 +1018,8 @@ Public Class FormulaBuilderForm
                     fbApp.Selection.Tables(1).Cell(CInt(mycurRowIndex(c)), CInt(mycurColIndex(c))).Select()
                     fbApp.Selection.Cells(1).Shading.BackgroundPatternColorIndex = WdColorIndex.wdBrightGreen
                 Next
+                ' The table is kept so GetFocusBAC can put the colours back wherever the selection is.
+                mySavedMultiCellChangeBackRange = fbApp.Selection.Tables(1).Range
                 mySavedBGRangeExists = True
             End If
             fbApp.ScreenUpdating = True
@@ -1102,6 +1171,71 @@ Public Class FormulaBuilderForm
         RefreshBookmarks()
         fRTSavedPosition = Len(FormulaWindowTextBox.Text)
         FormulaWindowTextBox.SelectionStart = fRTSavedPosition + 1
+    End Sub
+
+    ''' <summary>
+    ''' Puts back the shading ShadeSelectedCell changed (the turquoise range r2, or the green table
+    ''' cells with the colour indexes kept in mycurNumCells), then gives the focus back to the
+    ''' Formula Window.
+    ''' </summary>
+    Private Sub GetFocusBAC()
+        Try
+            If mySavedBGRangeExists = True Then
+                If r2 IsNot Nothing Then
+                    r2.Shading.BackgroundPatternColorIndex = mySavedBGColor
+                    r2 = Nothing
+                End If
+                If mySavedMultiCellChangeBackRange IsNot Nothing Then
+                    For a As Integer = 0 To cell - 1
+                        mySavedMultiCellChangeBackRange.Tables(1).Cell(CInt(mycurRowIndex(a)), CInt(mycurColIndex(a))).Shading.BackgroundPatternColorIndex = CInt(mycurNumCells(a))
+                    Next
+                    mySavedMultiCellChangeBackRange = Nothing
+                End If
+                mySavedBGRangeExists = False
+            End If
+            FormulaWindowTextBox.Focus()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            fbApp.ScreenUpdating = True
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Adds the name of every bookmark of the document to the bookmark list; callers clear the list
+    ''' first.
+    ''' </summary>
+    Private Sub RefreshBookmarks()
+        Try
+            For Each myBookmark As Word.Bookmark In fbApp.ActiveDocument.Bookmarks
+                BookmarkListBox.Items.Add(myBookmark.Name)
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            fbApp.ScreenUpdating = True
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the bookmark selected in the list from the document (its text stays), then refills
+    ''' the list.
+    ''' </summary>
+    Private Sub DeleteBookmarkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            GetFocusBAC()
+            Dim myBookmarkToDelete As String = BookmarkListBox.ListBox.SelectedItem
+            If myBookmarkToDelete = Nothing Then
+                MessageBox.Show("Please select a Bookmark name in the list", "Bookmark Name Missing", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
+            If fbApp.ActiveDocument.Bookmarks.Exists(myBookmarkToDelete) = True Then
+                fbApp.ActiveDocument.Bookmarks(myBookmarkToDelete).Delete()
+            End If
+            BookmarkListBox.Items.Clear()
+            RefreshBookmarks()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            fbApp.ScreenUpdating = True
+        End Try
     End Sub
 
     Private Sub KryptonPanel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)

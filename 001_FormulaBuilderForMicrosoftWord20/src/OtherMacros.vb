@@ -298,6 +298,29 @@ Module OtherMacros
     End Sub
 
     ''' <summary>
+    ''' Inserts an empty paragraph above the table holding the selection and puts the cursor there:
+    ''' the way to get a line above a table that starts the document. Outside a table it only calls
+    ''' CursorInCellTest.
+    ''' </summary>
+    Friend Sub InsertLineAboveTable()
+
+        Try
+            If Not wordApp.Selection.Information(Word.WdInformation.wdWithInTable) = True Then
+                CopyPasteFormulas.CursorInCellTest()
+                Exit Sub
+            End If
+            ' Splitting at the first row does not split the table; Word puts an empty paragraph
+            ' above it instead.
+            wordApp.Selection.Tables(1).Cell(1, 1).Select()
+            wordApp.Selection.SplitTable()
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            wordApp.ScreenUpdating = True
+        End Try
+
+    End Sub
+
+    ''' <summary>
     ''' Sets RegNowBuyURL from the BuyURL value under the product's key, trying HKEY_LOCAL_MACHINE
     ''' first and then HKEY_CURRENT_USER. If neither key exists, it uses a fixed address chosen by
     ''' edition.
@@ -996,6 +1019,36 @@ TestCellLeft:
             System.Windows.Forms.MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             wordApp.ScreenUpdating = True
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Records in myBMExists, myBMCount and myBMName the bookmarks lying within the cell that holds
+    ''' the selection (outside a table, within the selection), before the caller rewrites it;
+    ''' PreserveBookMark puts them back afterwards.
+    ''' </summary>
+    Friend Sub CheckIfBookMarkExists()
+
+        Dim myRange As Word.Range = wordApp.Selection.Range
+
+        Try
+            If myRange.Information(Word.WdInformation.wdWithInTable) = True Then
+                myRange = wordApp.Selection.Cells(1).Range
+            End If
+            myBMCount = 0
+            myBMName = Nothing
+            For Each myBookmark As Word.Bookmark In wordApp.ActiveDocument.Bookmarks
+                If myBookmark.Range.InRange(myRange) Then
+                    ReDim Preserve myBMName(myBMCount)
+                    myBMName(myBMCount) = myBookmark.Name
+                    myBMCount = myBMCount + 1
+                End If
+            Next
+            myBMExists = myBMCount > 0
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            wordApp.ScreenUpdating = True
+        End Try
+
     End Sub
 
     ''' <summary>

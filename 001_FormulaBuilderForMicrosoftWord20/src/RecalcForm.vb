@@ -220,4 +220,52 @@ Public Class RecalcForm
 
     End Sub
 
+    ''' <summary>
+    ''' Deletes the stray bookmarks: those, hidden ones included, that no longer cover any text and
+    ''' are not in a table cell. An empty bookmark in a cell stays, since PreserveBookMark and the
+    ''' Formula Builder put one in an empty cell on purpose.
+    ''' </summary>
+    Private Sub DeleteStrayBookmarks()
+
+        Dim myBookmarks As Microsoft.Office.Interop.Word.Bookmarks = oWordApp.ActiveDocument.Bookmarks
+
+        Try
+            myBookmarks.ShowHidden = True
+            ' Walked from the end, since a deletion moves the later bookmarks down one index.
+            For intI As Integer = myBookmarks.Count To 1 Step -1
+                With myBookmarks.Item(intI)
+                    If .Empty = True AndAlso .Range.Information(Microsoft.Office.Interop.Word.WdInformation.wdWithInTable) = False Then .Delete()
+                End With
+            Next intI
+            myBookmarks.ShowHidden = False
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Updates once more every formula field of the document whose code names a bookmark, so that a
+    ''' formula reading a bookmarked value shows what that value became in the recalculation.
+    ''' </summary>
+    Private Sub EvaluateAllBookmarkFields()
+
+        Try
+            For Each myField As Microsoft.Office.Interop.Word.Field In oWordApp.ActiveDocument.Fields
+                If myField.Type = Microsoft.Office.Interop.Word.WdFieldType.wdFieldExpression Then
+                    For Each myBookmark As Microsoft.Office.Interop.Word.Bookmark In oWordApp.ActiveDocument.Bookmarks
+                        ' Whole word only, so "Total" is not found in "Total2".
+                        If System.Text.RegularExpressions.Regex.IsMatch(myField.Code.Text, "\b" & myBookmark.Name & "\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase) Then
+                            myField.Update()
+                            Exit For
+                        End If
+                    Next
+                End If
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+    End Sub
+
 End Class

@@ -439,6 +439,65 @@ Partial Friend Class TableLinkForm
 
     End Sub
 
+    'SUB #9
+    ''' <summary>
+    ''' Fills the form for theCell at load. A table already named (a bookmark covering it) shows its
+    ''' name and theCell's address, ready for Insert Link; otherwise the form waits for a name.
+    ''' </summary>
+    Private Sub DetermineCellAddressForActiveCell()
+        Try
+            CellAddressForm.DetermineTableBMName()
+            If SameTableBMExist = True Then
+                thisName = myTableBookmarkName
+                TableNameTextBox.Text = thisName
+                myTableBookmarkName = Nothing
+                SameTableBMExist = False
+                Call Select_Table_Name()
+                Call ShowTableNamed()
+            Else
+                AssignTableNameButton.Text = "Assign A Name"
+                LinkToTableCellAddressTextBox.Text = "N/A"
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            objApplication.ScreenUpdating = True
+        End Try
+    End Sub
+
+    'SUB #10
+    ''' <summary>
+    ''' Runs once TableNameCheck has passed the typed name: the whole table holding the selection is
+    ''' bookmarked under it, its selected cell becomes theCell and Insert Link is offered.
+    ''' </summary>
+    Private Sub ApplyTableName()
+        Try
+            ' TableNameCheck lets an empty box through, and a bookmark needs a name.
+            If TableNameTextBox.Text = "" Then
+                Call InvalidCharactersMsg()
+                Exit Sub
+            End If
+            thisName = TableNameTextBox.Text
+            theCell = objApplication.Selection.Cells(1)
+            objApplication.Selection.Tables(1).Select()
+            Call AssignTableName()
+            ' AssignTableName reports a name Word refuses (one starting with a digit, say).
+            If objApplication.ActiveDocument.Bookmarks.Exists(thisName) Then Call ShowTableNamed()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            objApplication.ScreenUpdating = True
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The named state; TableLinkRefresh undoes it.
+    ''' </summary>
+    Private Sub ShowTableNamed()
+        TableNameTextBox.Enabled = False
+        AssignTableNameButton.Text = "Name Assigned"
+        AssignTableNameButton.Enabled = False
+        InsertTableLinkButton.Visible = True
+    End Sub
+
     Private Sub AssignTableNameButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AssignTableNameButton.Click
         Try
             'STEP #1
