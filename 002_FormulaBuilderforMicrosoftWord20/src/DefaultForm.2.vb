@@ -17,7 +17,7 @@ Partial Public Class DefaultForm
             ' Registers this form as the open instance. OnFormClosed clears these same three
             ' values, so the two handlers must stay in step.
             myFormLibrary.myDefaultForm = Me
-            MenuAction._reuseOpenForms = True
+            MenuAction.FRTFormOpened = True
             myFormLibrary.FRTActiveForm = Me
 
             Me.Icon = Resources2.GetIcon()
@@ -32,7 +32,7 @@ Partial Public Class DefaultForm
                 GetDropButton7.Enabled = False
                 ' One particular Word version gets the Office 2010 palette; every other version
                 ' falls back to Office 2007.
-                If LicenseModule.WordVersion = ResourceDecoder.DecryptString(708579678) Then
+                If StartUpModule.myWordVersion = ResourceDecoder.DecryptString(708579678) Then
                     GetDropButton7.Text = ResourceDecoder.DecryptString(708587330)
                     GetManager.GlobalPaletteMode = PaletteModeManager.Office2010Blue
                 Else
@@ -150,7 +150,7 @@ Partial Public Class DefaultForm
             '-------------------
             ' HELP
             '-------------------
-            HelpSource.HelpNamespace = LicenseModule.InstallPath + ResourceDecoder.DecryptString(708584047) + LicenseModule.KeyPath
+            HelpSource.HelpNamespace = StartUpModule.sProgramDir + ResourceDecoder.DecryptString(708584047) + StartUpModule.myHelpFile
 
             ' F1 on the form opens this single topic in the help file set above.
             HelpSource.SetHelpNavigator(Me, HelpNavigator.Topic)
@@ -175,7 +175,7 @@ Partial Public Class DefaultForm
     Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             myFormLibrary.myDefaultForm = Nothing
-            MenuAction._reuseOpenForms = False
+            MenuAction.FRTFormOpened = False
             myFormLibrary.FRTActiveForm = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ResourceDecoder.DecryptString(708588028))

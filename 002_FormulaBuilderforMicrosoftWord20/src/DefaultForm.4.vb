@@ -12,7 +12,7 @@ Partial Public Class DefaultForm
     ''' the appearance. The pairing is not sequential: First uses ItemEleven, Second ItemTen, Third
     ''' ItemTwelve and Fourth ItemThirteen.
     ''' </summary>
-    Private Sub CopyFirstFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopyFirstFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemEleven.Click
         Try
             Me.GetDropButton7.Text = Me.ItemEleven.Text
             ApplyFormAppearance()
@@ -21,7 +21,7 @@ Partial Public Class DefaultForm
         End Try
     End Sub
 
-    Private Sub CopySecondFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopySecondFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemTen.Click
         Try
             Me.GetDropButton7.Text = Me.ItemTen.Text
             ApplyFormAppearance()
@@ -30,7 +30,7 @@ Partial Public Class DefaultForm
         End Try
     End Sub
 
-    Private Sub CopyThirdFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopyThirdFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemTwelve.Click
         Try
             Me.GetDropButton7.Text = Me.ItemTwelve.Text
             ApplyFormAppearance()
@@ -39,7 +39,7 @@ Partial Public Class DefaultForm
         End Try
     End Sub
 
-    Private Sub CopyFourthFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopyFourthFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemThirteen.Click
         Try
             Me.GetDropButton7.Text = Me.ItemThirteen.Text
             ApplyFormAppearance()
@@ -56,7 +56,7 @@ Partial Public Class DefaultForm
     ''' This sets FB_Q1 in memory only. No Save() runs here, so the flag is persisted only when a
     ''' later handler calls Save().
     ''' </summary>
-    Private Sub EnableFbQuestionOne(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnableFbQuestionOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton2.Click
         Try
             SettingsAccess.GetSettings().FB_Q1 = True
         Catch ex As Exception
@@ -64,7 +64,7 @@ Partial Public Class DefaultForm
         End Try
     End Sub
 
-    Private Sub DisableFbQuestionOne(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DisableFbQuestionOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton1.Click
         Try
             SettingsAccess.GetSettings().FB_Q1 = False
         Catch ex As Exception
@@ -81,7 +81,7 @@ Partial Public Class DefaultForm
     ''' True. Each default goes into the control first and is then read back from it, so the saved
     ''' setting always matches the displayed text.
     ''' </summary>
-    Private Sub ApplyFbDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ApplyFbDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton4.Click
         Try
             Me.GetDropButton1.Text = cn.Base_Settings_Label_DecimalNumberFormat
             SettingsAccess.GetSettings().NumericFormat_FB = Me.GetDropButton1.Text
@@ -109,7 +109,7 @@ Partial Public Class DefaultForm
     ''' <summary>
     ''' This reloads the last saved FB values and unlocks the controls.
     ''' </summary>
-    Private Sub RestoreFbSettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RestoreFbSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton3.Click
         Try
             Me.GetDropButton1.Text = SettingsAccess.GetSettings().NumericFormat_FB
             Me.GetDropButton1.Enabled = True
@@ -142,7 +142,7 @@ Partial Public Class DefaultForm
     ''' <summary>
     ''' This saves on every raised event, so each edit of the text box writes settings at once.
     ''' </summary>
-    Private Sub SaveFbNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveFbNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetTextBox6.TextChanged
         Try
             SettingsAccess.GetSettings().NumericString_FB = Me.GetTextBox6.Text
             SettingsAccess.GetSettings().Save()
@@ -159,7 +159,7 @@ Partial Public Class DefaultForm
     ''' This follows the same pattern as the FB defaults, but for the NF fields, the
     ''' GetDropButton3/4 controls, GetTextBox5 and the NF_Q1 flag.
     ''' </summary>
-    Private Sub ApplyNfDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ApplyNfDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton6.Click
         Try
             Me.GetDropButton3.Text = cn.Base_Settings_Label_DecimalNumberFormat
             SettingsAccess.GetSettings().NumericFormat_NF = Me.GetDropButton3.Text
@@ -184,7 +184,7 @@ Partial Public Class DefaultForm
     ''' This mirrors the FB restore. SetString hides GetDropButton4 and GetLabel4 and enables
     ''' GetTextBox5.
     ''' </summary>
-    Private Sub RestoreNfSettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RestoreNfSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton5.Click
         Try
             Me.GetDropButton3.Text = SettingsAccess.GetSettings().NumericFormat_NF
             Me.GetDropButton3.Enabled = True
@@ -211,7 +211,7 @@ Partial Public Class DefaultForm
 
 #Region " Number Format TextBox "
 
-    Private Sub SaveNfNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveNfNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetTextBox5.TextChanged
         Try
             SettingsAccess.GetSettings().NumericString_NF = Me.GetTextBox5.Text
             SettingsAccess.GetSettings().Save()
@@ -227,7 +227,7 @@ Partial Public Class DefaultForm
     ''' <summary>
     ''' This follows the same pattern for the total-row fields. The flag here is TL_Q1.
     ''' </summary>
-    Private Sub ApplyTlDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ApplyTlDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton8.Click
         Try
             Me.GetDropButton5.Text = cn.Base_Settings_Label_DecimalNumberFormat
             SettingsAccess.GetSettings().NumericFormat_TL = Me.GetDropButton5.Text
@@ -235,12 +235,12 @@ Partial Public Class DefaultForm
             Me.GetDropButton6.Text = cn.Base_Settings_HeadingTabLabel_Period
             SettingsAccess.GetSettings().DecimalSetting_TL = Me.GetDropButton6.Text
             Me.GetDropButton6.Enabled = False
-            Me.TL_NumericString_textBox.Text = cn.Base_Settings_Label_NumericString
-            SettingsAccess.GetSettings().NumericString_TL = Me.TL_NumericString_textBox.Text
-            Me.TL_NumericString_textBox.Enabled = False
+            Me.GetTextBox4.Text = cn.Base_Settings_Label_NumericString
+            SettingsAccess.GetSettings().NumericString_TL = Me.GetTextBox4.Text
+            Me.GetTextBox4.Enabled = False
             Me.GetDropButton6.Visible = True
             Me.GetLabel6.Visible = True
-            Me.TL_NumericString_textBox.Enabled = False
+            Me.GetTextBox4.Enabled = False
             SettingsAccess.GetSettings().TL_Q1 = True
             SettingsAccess.GetSettings().Save()
         Catch ex As Exception
@@ -251,21 +251,21 @@ Partial Public Class DefaultForm
     ''' <summary>
     ''' The SetString check on GetDropButton5 decides whether TL_NumericString_textBox is editable.
     ''' </summary>
-    Private Sub RestoreTlSettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RestoreTlSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton7.Click
         Try
             Me.GetDropButton5.Text = SettingsAccess.GetSettings().NumericFormat_TL
             Me.GetDropButton5.Enabled = True
             Me.GetDropButton6.Text = SettingsAccess.GetSettings().DecimalSetting_TL
             Me.GetDropButton6.Enabled = True
-            Me.TL_NumericString_textBox.Text = SettingsAccess.GetSettings().NumericString_TL
+            Me.GetTextBox4.Text = SettingsAccess.GetSettings().NumericString_TL
             If Me.GetDropButton5.Text = cn.Base_Settings_Label_SetString Then
                 Me.GetDropButton6.Visible = False
                 Me.GetLabel6.Visible = False
-                Me.TL_NumericString_textBox.Enabled = True
+                Me.GetTextBox4.Enabled = True
             Else
                 Me.GetDropButton6.Visible = True
                 Me.GetLabel6.Visible = True
-                Me.TL_NumericString_textBox.Enabled = False
+                Me.GetTextBox4.Enabled = False
             End If
             SettingsAccess.GetSettings().TL_Q1 = False
             SettingsAccess.GetSettings().Save()
@@ -278,9 +278,9 @@ Partial Public Class DefaultForm
 
 #Region " Total Rows Numeric String "
 
-    Private Sub SaveTlNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveTlNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetTextBox4.TextChanged
         Try
-            SettingsAccess.GetSettings().NumericString_TL = Me.TL_NumericString_textBox.Text
+            SettingsAccess.GetSettings().NumericString_TL = Me.GetTextBox4.Text
             SettingsAccess.GetSettings().Save()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
@@ -295,9 +295,9 @@ Partial Public Class DefaultForm
     ''' The palette value depends only on LicenseModule.WordVersion, with 5 for "Navy" and 2 for
     ''' anything else. The dropdown is locked while FA_Q1 is True.
     ''' </summary>
-    Private Sub ApplyFormAppearance(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ApplyFormAppearance(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton10.Click
         Try
-            If LicenseModule.WordVersion = "Navy" Then
+            If StartUpModule.myWordVersion = "Navy" Then
                 SettingsAccess.GetSettings().FormAppearance = 5
                 Me.GetDropButton7.Text = cn.Base_Settings_Label_DefaultThemeLicenseMode
             Else
@@ -320,7 +320,7 @@ Partial Public Class DefaultForm
     ''' This only unlocks the dropdown. FormAppearance is left unchanged, so the palette reapplied
     ''' here is the last saved one.
     ''' </summary>
-    Private Sub ResetFormAppearance(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResetFormAppearance(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton9.Click
         Try
             Me.GetDropButton7.Enabled = True
             SettingsAccess.GetSettings().FA_Q1 = False
@@ -335,11 +335,11 @@ Partial Public Class DefaultForm
 
 #Region " Help Me "
 
-    Private Sub ShowHelpTopic(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowHelpTopic(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpLabel.Click
         Try
             ' The two parts are joined with no separator, so InstallPath and KeyPath together must
             ' already form a valid help file path.
-            Help.ShowHelp(Me, LicenseModule.InstallPath + "" + LicenseModule.KeyPath, HelpNavigator.Topic, cn.Base_HelpTopicTitle_Help_Table_of_Contents)
+            Help.ShowHelp(Me, StartUpModule.sProgramDir + "" + StartUpModule.myHelpFile, HelpNavigator.Topic, cn.Base_HelpTopicTitle_Help_Table_of_Contents)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
         End Try

@@ -25,7 +25,7 @@ Partial Public Class DefaultForm
     Friend WithEvents _contextMenuItem15 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
     Friend WithEvents _contextMenuItem16 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
     Friend WithEvents _contextMenuItem20 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
-    Friend WithEvents _helpLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents _helpLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents _helpProvider As System.Windows.Forms.HelpProvider
     Friend WithEvents _toolTip As System.Windows.Forms.ToolTip
     Friend WithEvents _captionLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel

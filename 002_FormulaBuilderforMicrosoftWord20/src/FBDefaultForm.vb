@@ -13,7 +13,7 @@ Public Class FBDefaultForm
     Private Sub FBDefaultForm_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             myFormLibrary.myDefaultForm = Nothing
-            MenuAction._reuseOpenForms = False
+            MenuAction.FRTFormOpened = False
             myFormLibrary.FRTActiveForm = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ResourceDecoder.DecryptString(708588028))
@@ -28,7 +28,7 @@ Public Class FBDefaultForm
         Try
 
             myFormLibrary.myDefaultForm = Me
-            MenuAction._reuseOpenForms = True
+            MenuAction.FRTFormOpened = True
             myFormLibrary.FRTActiveForm = Me
             Me.Icon = Resources2.GetIcon()
 
@@ -38,7 +38,7 @@ Public Class FBDefaultForm
             If SettingsAccess.GetSettings().FA_Q1 = True Then
                 FA_Radio_T.Checked = True
                 FADropDown.Enabled = False
-                If LicenseModule.WordVersion = ResourceDecoder.DecryptString(708579678) Then
+                If StartUpModule.myWordVersion = ResourceDecoder.DecryptString(708579678) Then
                     FADropDown.Text = ResourceDecoder.DecryptString(708587330)
                     Me.KryptonManager.GlobalPaletteMode = ComponentFactory.Krypton.Toolkit.PaletteModeManager.Office2010Blue
                 Else
@@ -97,7 +97,7 @@ Public Class FBDefaultForm
 
             ' The help file path is built the same way in HelpLabel_Click, so both must change
             ' together.
-            HelpProvider1.HelpNamespace = LicenseModule.InstallPath & ResourceDecoder.DecryptString(708584047) & LicenseModule.KeyPath
+            HelpProvider1.HelpNamespace = StartUpModule.sProgramDir & ResourceDecoder.DecryptString(708584047) & StartUpModule.myHelpFile
             Me.HelpProvider1.SetHelpNavigator(Me, HelpNavigator.Topic)
             Me.HelpProvider1.SetHelpKeyword(Me, ResourceDecoder.DecryptString(708579659))
 
@@ -169,7 +169,7 @@ Public Class FBDefaultForm
         NewText = Nothing
         Try
 
-            TableFormulaModule.InitLabels()
+            OtherMacros.myNumDecArray()
             ' Only acts while one of the two drop buttons has focus, which is the case when
             ' reached from their menu clicks. Otherwise, nothing changes.
             If FB_NFDropDown.Focused = True Or FB_DFDropDown.Focused = True Then
@@ -186,15 +186,15 @@ Public Class FBDefaultForm
                     FB_TextBox.Enabled = False
 
                     If Text1 = ResourceDecoder.DecryptString(708589649) Then
-                        NewText = TableFormulaModule.Labels(0, CInt(Val(Text2)))
+                        NewText = OtherMacros.myNumFormatArray(0, CInt(Val(Text2)))
 
                     ElseIf Text1 = ResourceDecoder.DecryptString(708589662) Then
-                        NewText = TableFormulaModule.Labels(1, CInt(Val(Text2)))
+                        NewText = OtherMacros.myNumFormatArray(1, CInt(Val(Text2)))
 
                     ElseIf Text1 = ResourceDecoder.DecryptString(708589642) Then
-                        NewText = TableFormulaModule.Labels(2, CInt(Val(Text2)))
+                        NewText = OtherMacros.myNumFormatArray(2, CInt(Val(Text2)))
                     ElseIf Text1 = ResourceDecoder.DecryptString(708589693) Then
-                        NewText = TableFormulaModule.Labels(3, CInt(Val(Text2)))
+                        NewText = OtherMacros.myNumFormatArray(3, CInt(Val(Text2)))
                     End If
 
                     FB_TextBox.Text = NewText
@@ -582,7 +582,7 @@ Public Class FBDefaultForm
     Private Sub HelpLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpLabel.Click
         Try
             ' Same path and keyword as those set on HelpProvider1 in Load.
-            Help.ShowHelp(Me, LicenseModule.InstallPath & ResourceDecoder.DecryptString(708584047) & LicenseModule.KeyPath, HelpNavigator.Topic, ResourceDecoder.DecryptString(708579659))
+            Help.ShowHelp(Me, StartUpModule.sProgramDir & ResourceDecoder.DecryptString(708584047) & StartUpModule.myHelpFile, HelpNavigator.Topic, ResourceDecoder.DecryptString(708579659))
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ResourceDecoder.DecryptString(708588028))
         End Try

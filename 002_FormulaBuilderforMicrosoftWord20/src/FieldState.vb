@@ -13,7 +13,7 @@ Friend Module FieldState
     ' Variable to hold message for when there is an error
     Private TheError As String = Nothing
 
-    Private wdApplication As Word.Application = AddInAccessor.GetAddIn().Application
+    Private wdApplication As Word.Application = Formula_Builder_For_Microsoft_Word_2010.Globals.ThisAddIn.Application
     ''' <summary>
     ''' ActiveDocument is read once, when the module is first used, so this keeps pointing at that
     ''' document after the user switches.

@@ -76,6 +76,6 @@ Friend Module MenuControls
     ''' <summary>
     ''' This is read once, when the module is first used, so the add-in must already be loaded.
     ''' </summary>
-    Private myApplication As Word.Application = AddInAccessor.GetAddIn().Application
+    Private myApplication As Word.Application = Formula_Builder_For_Microsoft_Word_2010.Globals.ThisAddIn.Application
 
 End Module

@@ -11,7 +11,7 @@ Friend Module RibbonControls
     '***********************************************************************************************
     '  GLOBAL DECLARATIONS
     '***********************************************************************************************
-    Private myApplication As Word.Application = AddInAccessor.GetAddIn().Application
+    Private myApplication As Word.Application = Formula_Builder_For_Microsoft_Word_2010.Globals.ThisAddIn.Application
 
     '***********************************************************************************************
     '  DESCLARATION FOR CREATING THE FRF TOOLBAR

@@ -6,7 +6,7 @@ Option Explicit On
  Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
 Friend Module SettingsAccess
     
-    Friend Function GetSettings() As Formula_Builder_for_Microsoft_Word_2003.MySettings
-        Return Formula_Builder_for_Microsoft_Word_2003.MySettings.Default
+    Friend Function GetSettings() As Formula_Builder_for_Microsoft_Word_2007.MySettings
+        Return Formula_Builder_for_Microsoft_Word_2007.MySettings.Default
     End Function
 End Module

@@ -9,7 +9,7 @@ Module TableState
     ''' <summary>
     ''' This is read once, when the module is first used.
     ''' </summary>
-    Private myApplication As Word.Application = AddInAccessor.GetAddIn().Application
+    Private myApplication As Word.Application = Formula_Builder_For_Microsoft_Word_2010.Globals.ThisAddIn.Application
 
     ' Module level data
     Private myTable As Word.Cells = Nothing
