@@ -95,6 +95,14 @@ Public Module Loader
         Dim file = If(args.Length > 0, args(0), Nothing)
         Dim app As New Word.ApplicationClass()
         If file IsNot Nothing AndAlso IO.File.Exists(file) Then app.OpenDocument(IO.File.ReadAllText(file))
+        ' What the add-in's setup program records on installing it, where it has not run: the
+        ' edition, the install day and folder. The licence check reads them and stays in force.
+        Const key As String = "HKEY_CURRENT_USER\Software\LanriTra, CPA, LLC\Formula Builder for Microsoft Word"
+        If Microsoft.Win32.Registry.GetValue(key, "InstallDate", Nothing) Is Nothing Then
+            Microsoft.Win32.Registry.SetValue(key, "Edition", "Accounting")
+            Microsoft.Win32.Registry.SetValue(key, "InstallDate", Date.Today.ToShortDateString())
+            Microsoft.Win32.Registry.SetValue(key, "InstallPath", AppDomain.CurrentDomain.BaseDirectory)
+        End If
         Try
             Start(app)
         Catch ex As Exception
