@@ -23,9 +23,13 @@ Public Module Host
 
     ''' <summary>Registry key the installer fills (edition, install date and folder).</summary>
     Public Const ProductKey As String = "HKEY_CURRENT_USER\Software\LanriTra, CPA, LLC\Formula Builder for Microsoft Word"
-    ''' <summary>Where the vendor's store records the buy address, and the address the tests put there.</summary>
+    ''' <summary>Where the vendor's store records the buy address.</summary>
     Public Const VendorKey As String = "HKEY_LOCAL_MACHINE\Software\Digital River\SoftwarePassport\Sample Vendor Inc\Formula Builder for Microsoft Word\0"
-    Public Const VendorBuyURL As String = "http://buy.formula-builder.test/accounting"
+    ''' <summary>The desktop here opens no web page, but it runs a program: the buy address and the
+    ''' help file the tests install are small programs that record each opening in Opened.</summary>
+    Public ReadOnly Desktop As String = IO.Path.Combine(IO.Path.GetTempPath(), "FormulaBuilderTests" & Process.GetCurrentProcess().Id)
+    Public ReadOnly BuyPage As String = IO.Path.Combine(Desktop, "buy")
+    Public ReadOnly Opened As String = IO.Path.Combine(Desktop, "opened")
     ''' <summary>The forms open right after the start.</summary>
     Public ReadOnly StartupForms As New List(Of String)
 
@@ -44,8 +48,10 @@ Public Module Host
                         ' What the installer writes; the licence check itself is untouched.
                         Microsoft.Win32.Registry.SetValue(ProductKey, "Edition", "Accounting")
                         Microsoft.Win32.Registry.SetValue(ProductKey, "InstallDate", Date.Today.AddDays(-3).ToShortDateString())
-                        Microsoft.Win32.Registry.SetValue(ProductKey, "InstallPath", AppDomain.CurrentDomain.BaseDirectory)
-                        Microsoft.Win32.Registry.SetValue(VendorKey, "BuyURL", VendorBuyURL)
+                        Microsoft.Win32.Registry.SetValue(ProductKey, "InstallPath", Desktop)
+                        Microsoft.Win32.Registry.SetValue(VendorKey, "BuyURL", BuyPage)
+                        Page(BuyPage)
+                        Page(IO.Path.Combine(Desktop, "Common", "FRT_Accounting_Edition.chm"))
                         App = New ApplicationClass()
                         App.OpenDocument("")
                         AddIn = WordHost.Loader.Start(App)
@@ -62,6 +68,12 @@ Public Module Host
             ready.WaitOne()
             If started IsNot Nothing Then Throw New Exception("The program did not start", started)
         End SyncLock
+    End Sub
+
+    Private Sub Page(path As String)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
+        IO.File.WriteAllText(path, "#!/bin/sh" & vbLf & "echo ""$0"" >> '" & Opened & "'" & vbLf)
+        Process.Start("chmod", "+x '" & path & "'").WaitForExit()
     End Sub
 
     ''' <summary>Runs an action on the program's thread and waits for it.</summary>

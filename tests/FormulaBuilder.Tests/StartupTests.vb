@@ -17,7 +17,7 @@ Public Class StartupTests
         Assert.False(Visible("TableRibbonGroup"))
         Assert.False(Visible("ToolsRibbonGroup"))
         Assert.False(Visible("HelpRibbonGroup"))
-        Assert.Equal(VendorBuyURL, Run(Function() OtherMacros.RegNowBuyURL))
+        Assert.Equal(BuyPage, Run(Function() OtherMacros.RegNowBuyURL))
 
         ' The day's notice is recorded, so a second check the same day shows none.
         Dim ini = New IniFile(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\FRT\FRT.INI")
