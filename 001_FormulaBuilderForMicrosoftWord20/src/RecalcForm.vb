@@ -221,9 +221,8 @@ Public Class RecalcForm
     End Sub
 
     ''' <summary>
-    ''' Deletes the stray bookmarks: those, hidden ones included, that no longer cover any text and
-    ''' are not in a table cell. An empty bookmark in a cell stays, since PreserveBookMark and the
-    ''' Formula Builder put one in an empty cell on purpose.
+    ''' Deletes the stray marker bookmarks: hidden ones (named with a leading "_") that no longer
+    ''' cover any text. The user's own bookmarks stay, empty or not.
     ''' </summary>
     Private Sub DeleteStrayBookmarks()
 
@@ -234,7 +233,7 @@ Public Class RecalcForm
             ' Walked from the end, since a deletion moves the later bookmarks down one index.
             For intI As Integer = myBookmarks.Count To 1 Step -1
                 With myBookmarks.Item(intI)
-                    If .Empty = True AndAlso .Range.Information(Microsoft.Office.Interop.Word.WdInformation.wdWithInTable) = False Then .Delete()
+                    If .Empty = True AndAlso .Name.StartsWith("_") Then .Delete()
                 End With
             Next intI
             myBookmarks.ShowHidden = False
