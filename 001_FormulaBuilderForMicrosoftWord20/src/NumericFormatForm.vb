@@ -368,8 +368,9 @@ Public Class NumericFormatForm
                         End If
                     End If
                     ' The old text showed a percent. A wrap just added is taken off again, leaving
-                    ' "=(X)"; otherwise "=25" becomes "=(25)/100".
-                    If InStr(textRange, "%") <> 0 Then
+                    ' "=(X)"; otherwise "=25" becomes "=(25)/100". A percent picture keeps the *100
+                    ' the formula already had.
+                    If InStr(textRange, "%") <> 0 AndAlso (InStr(myCellText, "%") = 0 OrElse insertPos > 0) Then
                         If InStr(myCellValue, ")*100") <> 0 Then
                             myCellValue = myCellValue.replace(")*100", ")")
                         Else
