@@ -78,6 +78,25 @@ Public Class TableJobTests
     End Sub
 
     <Fact>
+    Public Sub OneClickFormula_SumsTheUnbrokenRunAboveElseToTheLeftElseRefuses()
+        Dim doc = Open("Item|Q1|Q2|Sum" & vbLf & "A|text|5|" & vbLf & "B|20|7|" & vbLf & "C|30|9|" & vbLf & "Total|||")
+        Run(Sub() CType(WordHost.Loader.Control("FunctionDropDown"), Microsoft.Office.Tools.Ribbon.RibbonDropDownImpl).PerformSelect("SUM"))
+        Run(Sub() CType(WordHost.Loader.Control("NumericDropDown"), Microsoft.Office.Tools.Ribbon.RibbonDropDownImpl).PerformSelect("Fixed"))
+        Run(Sub() CType(WordHost.Loader.Control("DecimalDropDown"), Microsoft.Office.Tools.Ribbon.RibbonDropDownImpl).PerformSelect("0"))
+        Run(Sub() Sel().SelectCell(doc.Tables(1), 5, 2))
+        Click("QuickSumButton")
+        Assert.Equal("=SUM(B3:B4) \# ""0""", CellCode(5, 2))
+        Run(Sub() Sel().SelectCell(doc.Tables(1), 3, 4))
+        Click("QuickSumButton")
+        Assert.Equal("=SUM(B3:C3) \# ""0""", CellCode(3, 4))
+        Assert.Equal("27", CellText(3, 4))
+        Run(Sub() Sel().SelectCell(doc.Tables(1), 2, 4))
+        Click("QuickSumButton")
+        Assert.Null(CellCode(2, 4))
+        Assert.Single(Messages, Function(m) m.Contains("1-Click Formula only works automatically"))
+    End Sub
+
+    <Fact>
     Public Sub Underlines_SetAndClearTheBottomBorderOfEachSelectedCell()
         Dim doc = Open(Numbers)
         Run(Sub() Sel().SelectCells(doc.Tables(1), 4, 2, 4, 3))
