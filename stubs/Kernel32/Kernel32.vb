@@ -8,70 +8,24 @@
 Imports System.Collections.Generic
 Imports System.IO
 Imports System.Text
+Imports System.Text.RegularExpressions
 
 Public Module Kernel32
 
     Private ReadOnly Ansi As Encoding = Encoding.GetEncoding(1252)
 
-    ''' <summary>GetPrivateProfileStringA: the value of a key, or the default when the key (or the
-    ''' file) is missing. With lpKeyName Nothing, the key names of the section; with
-    ''' lpApplicationName Nothing, the section names (each ended by a null, as Windows fills the
-    ''' buffer; the StringBuilder receives the text up to the first null, as the marshaller copies it
-    ''' back). Returns the number of characters copied, without the terminating null.</summary>
+    ''' <summary>GetPrivateProfileStringA: the value of a key, or the default (its trailing blanks
+    ''' dropped) when the key or the file is missing, cut to nSize - 1 characters. Returns the number
+    ''' of characters copied.</summary>
     Public Function GetPrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String,
                                             ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder,
                                             ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-        Dim lines As List(Of String) = ReadLines(lpFileName)
-        Dim result As String
-        Dim count As Integer
-        Dim defaultText As String = If(lpDefault, "").TrimEnd(" "c)
-
-        If lpApplicationName Is Nothing OrElse lpKeyName Is Nothing Then
-            Dim names As List(Of String)
-            If lpApplicationName Is Nothing Then
-                names = SectionNames(lines)
-            Else
-                names = KeyNames(lines, lpApplicationName)
-            End If
-            ' Each name ends with a null; the list ends with a second null. A section with no keys
-            ' gives the default instead.
-            result = String.Join(vbNullChar, names.ToArray())
-            If names.Count > 0 Then
-                result &= vbNullChar
-            ElseIf lpApplicationName IsNot Nothing Then
-                result = defaultText
-            End If
-            count = result.Length
-            If nSize <= 2 Then
-                result = ""
-                count = 0
-            ElseIf count + 1 > nSize Then
-                result = result.Substring(0, nSize - 2)
-                count = nSize - 2
-            End If
-        Else
-            If lpKeyName = "" Then
-                result = ""
-            Else
-                result = FindValue(lines, lpApplicationName, lpKeyName)
-                If result Is Nothing Then result = defaultText
-            End If
-            count = result.Length
-            If nSize <= 0 Then
-                result = ""
-                count = 0
-            ElseIf count > nSize - 1 Then
-                result = result.Substring(0, nSize - 1)
-                count = nSize - 1
-            End If
-        End If
-
-        If lpReturnedString IsNot Nothing Then
-            lpReturnedString.Length = 0
-            Dim firstNull As Integer = result.IndexOf(vbNullChar)
-            lpReturnedString.Append(If(firstNull >= 0, result.Substring(0, firstNull), result))
-        End If
-        Return count
+        Dim result As String = FindValue(ReadLines(lpFileName), lpApplicationName, lpKeyName)
+        If result Is Nothing Then result = If(lpDefault, "").TrimEnd(" "c)
+        If result.Length > nSize - 1 Then result = result.Substring(0, Math.Max(nSize - 1, 0))
+        lpReturnedString.Length = 0
+        lpReturnedString.Append(result)
+        Return result.Length
     End Function
 
     ''' <summary>WritePrivateProfileStringA: sets a key (creating the section and the file as
@@ -124,36 +78,16 @@ Public Module Kernel32
         Return 1
     End Function
 
-    ''' <summary>GetPrivateProfileIntA: the number at the start of the key's value (blanks, a sign,
-    ''' decimal digits or 0x and hex digits; no digits give 0), or nDefault when the key is missing or
-    ''' empty.</summary>
+    ''' <summary>GetPrivateProfileIntA: the number at the start of the key's value (no digits give
+    ''' 0), or nDefault when the key is missing or empty.</summary>
     Public Function GetPrivateProfileInt(ByVal lpApplicationName As String, ByVal lpKeyName As String,
                                          ByVal nDefault As Integer, ByVal lpFileName As String) As Integer
         If lpApplicationName Is Nothing OrElse lpKeyName Is Nothing Then Return nDefault
         Dim value As String = FindValue(ReadLines(lpFileName), lpApplicationName, lpKeyName)
         If String.IsNullOrEmpty(value) Then Return nDefault
 
-        Dim i As Integer = 0
-        Dim negative As Boolean = False
-        Dim radix As Integer = 10
-        Dim number As Long = 0
-        If value(i) = "+"c OrElse value(i) = "-"c Then
-            negative = (value(i) = "-"c)
-            i += 1
-        End If
-        If i + 1 < value.Length AndAlso value(i) = "0"c AndAlso (value(i + 1) = "x"c OrElse value(i + 1) = "X"c) Then
-            radix = 16
-            i += 2
-        End If
-        While i < value.Length
-            Dim digit As Integer = "0123456789abcdef".IndexOf(Char.ToLowerInvariant(value(i)))
-            If digit < 0 OrElse digit >= radix Then Exit While
-            number = (number * radix + digit) And &HFFFFFFFFL
-            i += 1
-        End While
-        If negative Then number = (-number) And &HFFFFFFFFL
-        ' The result is a 32-bit value; above Integer.MaxValue it reads back negative.
-        Return CInt(If(number > Integer.MaxValue, number - &H100000000L, number))
+        Dim number As Match = Regex.Match(value, "^[+-]?\d+")
+        Return If(number.Success, CInt(number.Value), 0)
     End Function
 
     ''' <summary>WritePrivateProfileStringA with NULL section, key and string: Windows flushes its
@@ -233,27 +167,6 @@ Public Module Kernel32
             value = value.Substring(1, value.Length - 2)
         End If
         Return value
-    End Function
-
-    Private Function SectionNames(ByVal lines As List(Of String)) As List(Of String)
-        Dim names As New List(Of String)
-        If lines Is Nothing Then Return names
-        For Each line As String In lines
-            Dim name As String = SectionName(line)
-            If name IsNot Nothing Then names.Add(name)
-        Next
-        Return names
-    End Function
-
-    Private Function KeyNames(ByVal lines As List(Of String), ByVal section As String) As List(Of String)
-        Dim names As New List(Of String)
-        Dim first As Integer, last As Integer
-        If Not FindSection(lines, section, first, last) Then Return names
-        For i As Integer = first + 1 To last
-            Dim name As String = KeyName(lines(i))
-            If name IsNot Nothing Then names.Add(name)
-        Next
-        Return names
     End Function
 
 End Module
