@@ -71,11 +71,10 @@ Namespace ComponentFactory.Krypton.Toolkit
         Implements ISupportInitialize
 
         Private ReadOnly _panel As New KryptonGroupPanel()
-        Private ReadOnly _stateCommon As PaletteDoubleRedirect
         Private _groupBackStyle As PaletteBackStyle
 
         Public Sub New()
-            _stateCommon = New PaletteDoubleRedirect(AddressOf ApplyPalette)
+            StateCommon = New PaletteDoubleRedirect(AddressOf ApplyPalette)
             BorderStyle = BorderStyle.FixedSingle
             _panel.Dock = DockStyle.Fill
             Controls.Add(_panel)
@@ -88,10 +87,6 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Property
 
         Public ReadOnly Property StateCommon As PaletteDoubleRedirect
-            Get
-                Return _stateCommon
-            End Get
-        End Property
 
         Public Property GroupBackStyle As PaletteBackStyle
             Get
@@ -109,7 +104,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Sub
 
         Private Sub ApplyPalette()
-            BorderStyle = If(_stateCommon.Border.Draw = InheritBool.False, BorderStyle.None, BorderStyle.FixedSingle)
+            BorderStyle = If(StateCommon.Border.Draw = InheritBool.False, BorderStyle.None, BorderStyle.FixedSingle)
         End Sub
     End Class
 
@@ -144,35 +139,20 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonLabel
         Inherits Label
 
-        Private ReadOnly _values As LabelValues
-        Private ReadOnly _stateCommon As PaletteContent
-        Private ReadOnly _stateNormal As PaletteContent
         Private _orientation As VisualOrientation = VisualOrientation.Top
 
         Public Sub New()
-            _values = New LabelValues(Me)
-            _stateCommon = New PaletteContent(AddressOf ApplyPalette)
-            _stateNormal = New PaletteContent(AddressOf ApplyPalette)
+            Values = New LabelValues(Me)
+            StateCommon = New PaletteContent(AddressOf ApplyPalette)
+            StateNormal = New PaletteContent(AddressOf ApplyPalette)
             AutoSize = True
         End Sub
 
         Public ReadOnly Property Values As LabelValues
-            Get
-                Return _values
-            End Get
-        End Property
 
         Public ReadOnly Property StateCommon As PaletteContent
-            Get
-                Return _stateCommon
-            End Get
-        End Property
 
         Public ReadOnly Property StateNormal As PaletteContent
-            Get
-                Return _stateNormal
-            End Get
-        End Property
 
         ''' <summary>Left and Right draw the text turned, reading up or down.</summary>
         Public Property Orientation As VisualOrientation
@@ -205,11 +185,11 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Sub
 
         Private Sub ApplyPalette()
-            Dim f As Font = PaletteApply.FirstFont(_stateNormal.ShortText.Font, _stateCommon.ShortText.Font)
+            Dim f As Font = PaletteApply.FirstFont(StateNormal.ShortText.Font, StateCommon.ShortText.Font)
             If f IsNot Nothing Then Font = f
-            Dim c As Color = PaletteApply.FirstColor(_stateNormal.ShortText.Color1, _stateCommon.ShortText.Color1)
+            Dim c As Color = PaletteApply.FirstColor(StateNormal.ShortText.Color1, StateCommon.ShortText.Color1)
             If Not c.IsEmpty Then ForeColor = c
-            Dim align As PaletteRelativeAlign = If(_stateNormal.ShortText.TextH <> PaletteRelativeAlign.Inherit, _stateNormal.ShortText.TextH, _stateCommon.ShortText.TextH)
+            Dim align As PaletteRelativeAlign = If(StateNormal.ShortText.TextH <> PaletteRelativeAlign.Inherit, StateNormal.ShortText.TextH, StateCommon.ShortText.TextH)
             Select Case align
                 Case PaletteRelativeAlign.Near
                     TextAlign = ContentAlignment.MiddleLeft
@@ -226,29 +206,19 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonHeader
         Inherits Label
 
-        Private ReadOnly _values As HeaderValues
-        Private ReadOnly _stateCommon As PaletteHeaderRedirect
         Private _headerStyle As HeaderStyle = HeaderStyle.Primary
         Private _orientation As VisualOrientation = VisualOrientation.Top
 
         Public Sub New()
-            _values = New HeaderValues(Me)
-            _stateCommon = New PaletteHeaderRedirect(AddressOf Invalidate)
+            Values = New HeaderValues(Me)
+            StateCommon = New PaletteHeaderRedirect(AddressOf Invalidate)
             Text = "Heading"
             BackColor = SystemColors.GradientActiveCaption
         End Sub
 
         Public ReadOnly Property Values As HeaderValues
-            Get
-                Return _values
-            End Get
-        End Property
 
         Public ReadOnly Property StateCommon As PaletteHeaderRedirect
-            Get
-                Return _stateCommon
-            End Get
-        End Property
 
         Public Property HeaderStyle As HeaderStyle
             Get
@@ -273,19 +243,19 @@ Namespace ComponentFactory.Krypton.Toolkit
             Dim g As Graphics = e.Graphics
             Dim area As Rectangle = PaletteApply.Turn(g, ClientSize, _orientation)
             Dim x As Single = area.X + 2
-            If _values.Image IsNot Nothing Then
-                g.DrawImage(_values.Image, x, area.Y + (area.Height - _values.Image.Height) \ 2)
-                x += _values.Image.Width + 2
+            If Values.Image IsNot Nothing Then
+                g.DrawImage(Values.Image, x, area.Y + (area.Height - Values.Image.Height) \ 2)
+                x += Values.Image.Width + 2
             End If
-            Dim headingFont As Font = If(_stateCommon.Content.ShortText.Font, Font)
-            Dim descriptionFont As Font = If(_stateCommon.Content.LongText.Font, Font)
+            Dim headingFont As Font = If(StateCommon.Content.ShortText.Font, Font)
+            Dim descriptionFont As Font = If(StateCommon.Content.LongText.Font, Font)
             Using brush As New SolidBrush(ForeColor), format As New StringFormat(StringFormatFlags.NoWrap)
                 format.LineAlignment = StringAlignment.Center
                 format.Trimming = StringTrimming.EllipsisCharacter
                 g.DrawString(Text, headingFont, brush, New RectangleF(x, area.Y, Math.Max(0, area.Right - x), area.Height), format)
                 x += g.MeasureString(Text, headingFont).Width + 6
-                If Not String.IsNullOrEmpty(_values.Description) AndAlso x < area.Right Then
-                    g.DrawString(_values.Description, descriptionFont, brush, New RectangleF(x, area.Y, area.Right - x, area.Height), format)
+                If Not String.IsNullOrEmpty(Values.Description) AndAlso x < area.Right Then
+                    g.DrawString(Values.Description, descriptionFont, brush, New RectangleF(x, area.Y, area.Right - x, area.Height), format)
                 End If
             End Using
         End Sub
@@ -294,50 +264,25 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonButton
         Inherits Button
 
-        Private ReadOnly _values As ButtonValues
-        Private ReadOnly _stateCommon As PaletteTripleRedirect
-        Private ReadOnly _stateNormal As PaletteTriple
-        Private ReadOnly _stateTracking As PaletteTriple
-        Private ReadOnly _overrideDefault As PaletteTripleRedirect
         Private _kryptonContextMenu As KryptonContextMenu
 
         Public Sub New()
-            _values = New ButtonValues(Me)
-            _stateCommon = New PaletteTripleRedirect(AddressOf ApplyPalette)
-            _stateNormal = New PaletteTriple(AddressOf ApplyPalette)
-            _stateTracking = New PaletteTriple(Nothing)
-            _overrideDefault = New PaletteTripleRedirect(Nothing)
+            Values = New ButtonValues(Me)
+            StateCommon = New PaletteTripleRedirect(AddressOf ApplyPalette)
+            StateNormal = New PaletteTriple(AddressOf ApplyPalette)
+            StateTracking = New PaletteTriple(Nothing)
+            OverrideDefault = New PaletteTripleRedirect(Nothing)
         End Sub
 
         Public ReadOnly Property Values As ButtonValues
-            Get
-                Return _values
-            End Get
-        End Property
 
         Public ReadOnly Property StateCommon As PaletteTripleRedirect
-            Get
-                Return _stateCommon
-            End Get
-        End Property
 
         Public ReadOnly Property StateNormal As PaletteTriple
-            Get
-                Return _stateNormal
-            End Get
-        End Property
 
         Public ReadOnly Property StateTracking As PaletteTriple
-            Get
-                Return _stateTracking
-            End Get
-        End Property
 
         Public ReadOnly Property OverrideDefault As PaletteTripleRedirect
-            Get
-                Return _overrideDefault
-            End Get
-        End Property
 
         ''' <summary>Shown when the button is right-clicked.</summary>
         Public Property KryptonContextMenu As KryptonContextMenu
@@ -357,11 +302,11 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Sub
 
         Private Sub ApplyPalette()
-            Dim f As Font = PaletteApply.FirstFont(_stateNormal.Content.ShortText.Font, _stateCommon.Content.ShortText.Font)
+            Dim f As Font = PaletteApply.FirstFont(StateNormal.Content.ShortText.Font, StateCommon.Content.ShortText.Font)
             If f IsNot Nothing Then Font = f
-            Dim c As Color = PaletteApply.FirstColor(_stateNormal.Content.ShortText.Color1, _stateCommon.Content.ShortText.Color1)
+            Dim c As Color = PaletteApply.FirstColor(StateNormal.Content.ShortText.Color1, StateCommon.Content.ShortText.Color1)
             If Not c.IsEmpty Then ForeColor = c
-            c = PaletteApply.FirstColor(_stateNormal.Back.Color1, _stateCommon.Back.Color1)
+            c = PaletteApply.FirstColor(StateNormal.Back.Color1, StateCommon.Back.Color1)
             If Not c.IsEmpty Then BackColor = c
         End Sub
     End Class
@@ -373,53 +318,28 @@ Namespace ComponentFactory.Krypton.Toolkit
         Inherits Button
 
         Private Const ArrowWidth As Integer = 14
-        Private ReadOnly _values As ButtonValues
-        Private ReadOnly _stateCommon As PaletteTripleRedirect
-        Private ReadOnly _stateNormal As PaletteTriple
-        Private ReadOnly _stateTracking As PaletteTriple
-        Private ReadOnly _statePressed As PaletteTriple
         Private _kryptonContextMenu As KryptonContextMenu
         Private _splitter As Boolean = True
         Private _arrowPressed As Boolean
 
         Public Sub New()
-            _values = New ButtonValues(Me)
-            _stateCommon = New PaletteTripleRedirect(AddressOf ApplyPalette)
-            _stateNormal = New PaletteTriple(AddressOf ApplyPalette)
-            _stateTracking = New PaletteTriple(Nothing)
-            _statePressed = New PaletteTriple(Nothing)
+            Values = New ButtonValues(Me)
+            StateCommon = New PaletteTripleRedirect(AddressOf ApplyPalette)
+            StateNormal = New PaletteTriple(AddressOf ApplyPalette)
+            StateTracking = New PaletteTriple(Nothing)
+            StatePressed = New PaletteTriple(Nothing)
             Padding = New Padding(0, 0, ArrowWidth, 0)
         End Sub
 
         Public ReadOnly Property Values As ButtonValues
-            Get
-                Return _values
-            End Get
-        End Property
 
         Public ReadOnly Property StateCommon As PaletteTripleRedirect
-            Get
-                Return _stateCommon
-            End Get
-        End Property
 
         Public ReadOnly Property StateNormal As PaletteTriple
-            Get
-                Return _stateNormal
-            End Get
-        End Property
 
         Public ReadOnly Property StateTracking As PaletteTriple
-            Get
-                Return _stateTracking
-            End Get
-        End Property
 
         Public ReadOnly Property StatePressed As PaletteTriple
-            Get
-                Return _statePressed
-            End Get
-        End Property
 
         Public Property Splitter As Boolean
             Get
@@ -468,11 +388,11 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Sub
 
         Private Sub ApplyPalette()
-            Dim f As Font = PaletteApply.FirstFont(_stateNormal.Content.ShortText.Font, _stateCommon.Content.ShortText.Font)
+            Dim f As Font = PaletteApply.FirstFont(StateNormal.Content.ShortText.Font, StateCommon.Content.ShortText.Font)
             If f IsNot Nothing Then Font = f
-            Dim c As Color = PaletteApply.FirstColor(_stateNormal.Content.ShortText.Color1, _stateCommon.Content.ShortText.Color1)
+            Dim c As Color = PaletteApply.FirstColor(StateNormal.Content.ShortText.Color1, StateCommon.Content.ShortText.Color1)
             If Not c.IsEmpty Then ForeColor = c
-            c = PaletteApply.FirstColor(_stateNormal.Back.Color1, _stateCommon.Back.Color1)
+            c = PaletteApply.FirstColor(StateNormal.Back.Color1, StateCommon.Back.Color1)
             If Not c.IsEmpty Then BackColor = c
         End Sub
     End Class
@@ -480,32 +400,21 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonRadioButton
         Inherits RadioButton
 
-        Private ReadOnly _values As LabelValues
-
         Public Sub New()
-            _values = New LabelValues(Me)
+            Values = New LabelValues(Me)
         End Sub
 
         Public ReadOnly Property Values As LabelValues
-            Get
-                Return _values
-            End Get
-        End Property
     End Class
 
     Public Class KryptonTextBox
         Inherits TextBox
 
-        Private ReadOnly _stateCommon As PaletteInputControlTripleRedirect
-        Private ReadOnly _stateNormal As PaletteInputControlTripleStates
-        Private ReadOnly _stateActive As PaletteInputControlTripleStates
-        Private ReadOnly _stateDisabled As PaletteInputControlTripleStates
-
         Public Sub New()
-            _stateCommon = New PaletteInputControlTripleRedirect(AddressOf ApplyPalette)
-            _stateNormal = New PaletteInputControlTripleStates(AddressOf ApplyPalette)
-            _stateActive = New PaletteInputControlTripleStates(Nothing)
-            _stateDisabled = New PaletteInputControlTripleStates(Nothing)
+            StateCommon = New PaletteInputControlTripleRedirect(AddressOf ApplyPalette)
+            StateNormal = New PaletteInputControlTripleStates(AddressOf ApplyPalette)
+            StateActive = New PaletteInputControlTripleStates(Nothing)
+            StateDisabled = New PaletteInputControlTripleStates(Nothing)
         End Sub
 
         ''' <summary>The text box itself.</summary>
@@ -516,33 +425,17 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Property
 
         Public ReadOnly Property StateCommon As PaletteInputControlTripleRedirect
-            Get
-                Return _stateCommon
-            End Get
-        End Property
 
         Public ReadOnly Property StateNormal As PaletteInputControlTripleStates
-            Get
-                Return _stateNormal
-            End Get
-        End Property
 
         Public ReadOnly Property StateActive As PaletteInputControlTripleStates
-            Get
-                Return _stateActive
-            End Get
-        End Property
 
         Public ReadOnly Property StateDisabled As PaletteInputControlTripleStates
-            Get
-                Return _stateDisabled
-            End Get
-        End Property
 
         Private Sub ApplyPalette()
-            Dim f As Font = PaletteApply.FirstFont(_stateNormal.Content.Font, _stateCommon.Content.Font)
+            Dim f As Font = PaletteApply.FirstFont(StateNormal.Content.Font, StateCommon.Content.Font)
             If f IsNot Nothing Then Font = f
-            Dim c As Color = PaletteApply.FirstColor(_stateNormal.Back.Color1, _stateCommon.Back.Color1)
+            Dim c As Color = PaletteApply.FirstColor(StateNormal.Back.Color1, StateCommon.Back.Color1)
             If Not c.IsEmpty Then BackColor = c
         End Sub
     End Class
@@ -550,16 +443,11 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonListBox
         Inherits ListBox
 
-        Private ReadOnly _stateCommon As PaletteListStateRedirect
-        Private ReadOnly _stateNormal As PaletteListState
-        Private ReadOnly _stateTracking As PaletteListItemTriple
-        Private ReadOnly _statePressed As PaletteListItemTriple
-
         Public Sub New()
-            _stateCommon = New PaletteListStateRedirect(AddressOf ApplyPalette)
-            _stateNormal = New PaletteListState(AddressOf ApplyPalette)
-            _stateTracking = New PaletteListItemTriple(Nothing)
-            _statePressed = New PaletteListItemTriple(Nothing)
+            StateCommon = New PaletteListStateRedirect(AddressOf ApplyPalette)
+            StateNormal = New PaletteListState(AddressOf ApplyPalette)
+            StateTracking = New PaletteListItemTriple(Nothing)
+            StatePressed = New PaletteListItemTriple(Nothing)
         End Sub
 
         ''' <summary>The list box itself.</summary>
@@ -570,31 +458,15 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Property
 
         Public ReadOnly Property StateCommon As PaletteListStateRedirect
-            Get
-                Return _stateCommon
-            End Get
-        End Property
 
         Public ReadOnly Property StateNormal As PaletteListState
-            Get
-                Return _stateNormal
-            End Get
-        End Property
 
         Public ReadOnly Property StateTracking As PaletteListItemTriple
-            Get
-                Return _stateTracking
-            End Get
-        End Property
 
         Public ReadOnly Property StatePressed As PaletteListItemTriple
-            Get
-                Return _statePressed
-            End Get
-        End Property
 
         Private Sub ApplyPalette()
-            Dim f As Font = PaletteApply.FirstFont(_stateNormal.Item.Content.ShortText.Font, _stateCommon.Item.Content.ShortText.Font)
+            Dim f As Font = PaletteApply.FirstFont(StateNormal.Item.Content.ShortText.Font, StateCommon.Item.Content.ShortText.Font)
             If f IsNot Nothing Then Font = f
         End Sub
     End Class

@@ -142,28 +142,18 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class PaletteContent
         Private ReadOnly _changed As Action
-        Private ReadOnly _shortText As PaletteContentText
-        Private ReadOnly _longText As PaletteContentText
         ' Krypton's "inherit" padding.
         Private _padding As New Padding(-1)
 
         Friend Sub New(ByVal changed As Action)
             _changed = changed
-            _shortText = New PaletteContentText(changed)
-            _longText = New PaletteContentText(changed)
+            ShortText = New PaletteContentText(changed)
+            LongText = New PaletteContentText(changed)
         End Sub
 
         Public ReadOnly Property ShortText As PaletteContentText
-            Get
-                Return _shortText
-            End Get
-        End Property
 
         Public ReadOnly Property LongText As PaletteContentText
-            Get
-                Return _longText
-            End Get
-        End Property
 
         Public Property Padding As Padding
             Get
@@ -285,47 +275,27 @@ Namespace ComponentFactory.Krypton.Toolkit
     ' ----- states -----
 
     Public Class PaletteTriple
-        Private ReadOnly _back As PaletteBack
-        Private ReadOnly _content As PaletteContent
 
         Friend Sub New(ByVal changed As Action)
-            _back = New PaletteBack(changed)
-            _content = New PaletteContent(changed)
+            Back = New PaletteBack(changed)
+            Content = New PaletteContent(changed)
         End Sub
 
         Public ReadOnly Property Back As PaletteBack
-            Get
-                Return _back
-            End Get
-        End Property
 
         Public ReadOnly Property Content As PaletteContent
-            Get
-                Return _content
-            End Get
-        End Property
     End Class
 
     Public Class PaletteTripleRedirect
-        Private ReadOnly _back As PaletteBack
-        Private ReadOnly _content As PaletteContent
 
         Friend Sub New(ByVal changed As Action)
-            _back = New PaletteBack(changed)
-            _content = New PaletteContent(changed)
+            Back = New PaletteBack(changed)
+            Content = New PaletteContent(changed)
         End Sub
 
         Public ReadOnly Property Back As PaletteBack
-            Get
-                Return _back
-            End Get
-        End Property
 
         Public ReadOnly Property Content As PaletteContent
-            Get
-                Return _content
-            End Get
-        End Property
     End Class
 
     Public Class PaletteTripleMetricRedirect
@@ -353,177 +323,112 @@ Namespace ComponentFactory.Krypton.Toolkit
     End Class
 
     Public Class PaletteDoubleRedirect
-        Private ReadOnly _border As PaletteBorder
 
         Friend Sub New(ByVal changed As Action)
-            _border = New PaletteBorder(changed)
+            Border = New PaletteBorder(changed)
         End Sub
 
         Public ReadOnly Property Border As PaletteBorder
-            Get
-                Return _border
-            End Get
-        End Property
     End Class
 
     Public Class PaletteFormRedirect
         Inherits PaletteDoubleRedirect
-        Private ReadOnly _header As PaletteHeaderButtonRedirect
 
         Friend Sub New(ByVal changed As Action)
             MyBase.New(changed)
-            _header = New PaletteHeaderButtonRedirect(changed)
+            Header = New PaletteHeaderButtonRedirect(changed)
         End Sub
 
         Public ReadOnly Property Header As PaletteHeaderButtonRedirect
-            Get
-                Return _header
-            End Get
-        End Property
     End Class
 
     Public Class PaletteInputControlTripleRedirect
-        Private ReadOnly _back As PaletteInputControlBackStates
-        Private ReadOnly _content As PaletteInputControlContentStates
 
         Friend Sub New(ByVal changed As Action)
-            _back = New PaletteInputControlBackStates(changed)
-            _content = New PaletteInputControlContentStates(changed)
+            Back = New PaletteInputControlBackStates(changed)
+            Content = New PaletteInputControlContentStates(changed)
         End Sub
 
         Public ReadOnly Property Back As PaletteInputControlBackStates
-            Get
-                Return _back
-            End Get
-        End Property
 
         Public ReadOnly Property Content As PaletteInputControlContentStates
-            Get
-                Return _content
-            End Get
-        End Property
     End Class
 
     Public Class PaletteInputControlTripleStates
-        Private ReadOnly _back As PaletteInputControlBackStates
-        Private ReadOnly _content As PaletteInputControlContentStates
 
         Friend Sub New(ByVal changed As Action)
-            _back = New PaletteInputControlBackStates(changed)
-            _content = New PaletteInputControlContentStates(changed)
+            Back = New PaletteInputControlBackStates(changed)
+            Content = New PaletteInputControlContentStates(changed)
         End Sub
 
         Public ReadOnly Property Back As PaletteInputControlBackStates
-            Get
-                Return _back
-            End Get
-        End Property
 
         Public ReadOnly Property Content As PaletteInputControlContentStates
-            Get
-                Return _content
-            End Get
-        End Property
     End Class
 
     Public Class PaletteComboBoxRedirect
-        Private ReadOnly _item As PaletteTripleRedirect
 
         Friend Sub New(ByVal changed As Action)
-            _item = New PaletteTripleRedirect(changed)
+            Item = New PaletteTripleRedirect(changed)
         End Sub
 
         Public ReadOnly Property Item As PaletteTripleRedirect
-            Get
-                Return _item
-            End Get
-        End Property
     End Class
 
     Public Class PaletteComboBoxStates
-        Private ReadOnly _item As PaletteTriple
 
         Friend Sub New(ByVal changed As Action)
-            _item = New PaletteTriple(changed)
+            Item = New PaletteTriple(changed)
         End Sub
 
         Public ReadOnly Property Item As PaletteTriple
-            Get
-                Return _item
-            End Get
-        End Property
     End Class
 
     Public Class PaletteComboBoxJustItemStates
-        Private ReadOnly _item As PaletteTriple
 
         Friend Sub New(ByVal changed As Action)
-            _item = New PaletteTriple(changed)
+            Item = New PaletteTriple(changed)
         End Sub
 
         Public ReadOnly Property Item As PaletteTriple
-            Get
-                Return _item
-            End Get
-        End Property
     End Class
 
     Public Class PaletteListStateRedirect
         Inherits PaletteDoubleRedirect
-        Private ReadOnly _item As PaletteTripleRedirect
 
         Friend Sub New(ByVal changed As Action)
             MyBase.New(changed)
-            _item = New PaletteTripleRedirect(changed)
+            Item = New PaletteTripleRedirect(changed)
         End Sub
 
         Public ReadOnly Property Item As PaletteTripleRedirect
-            Get
-                Return _item
-            End Get
-        End Property
     End Class
 
     Public Class PaletteListState
-        Private ReadOnly _item As PaletteTriple
 
         Friend Sub New(ByVal changed As Action)
-            _item = New PaletteTriple(changed)
+            Item = New PaletteTriple(changed)
         End Sub
 
         Public ReadOnly Property Item As PaletteTriple
-            Get
-                Return _item
-            End Get
-        End Property
     End Class
 
     Public Class PaletteListItemTriple
-        Private ReadOnly _item As PaletteTriple
 
         Friend Sub New(ByVal changed As Action)
-            _item = New PaletteTriple(changed)
+            Item = New PaletteTriple(changed)
         End Sub
 
         Public ReadOnly Property Item As PaletteTriple
-            Get
-                Return _item
-            End Get
-        End Property
     End Class
 
     Public Class PaletteContextMenuItemState
-        Private ReadOnly _itemTextStandard As PaletteContentJustText
 
         Friend Sub New(ByVal changed As Action)
-            _itemTextStandard = New PaletteContentJustText(changed)
+            ItemTextStandard = New PaletteContentJustText(changed)
         End Sub
 
         Public ReadOnly Property ItemTextStandard As PaletteContentJustText
-            Get
-                Return _itemTextStandard
-            End Get
-        End Property
     End Class
 
     ' ----- KryptonPalette's label styles -----
