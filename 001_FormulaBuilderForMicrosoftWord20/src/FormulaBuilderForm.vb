@@ -108,6 +108,7 @@ Public Class FormulaBuilderForm
             RefreshBookmarks()
             ' StartTimer1 takes no parameters; relaxed delegate conversion accepts it.
             AddHandler Timer1.Tick, AddressOf StartTimer1
+            AddHandler fbApp.WindowBeforeDoubleClick, AddressOf DOUBLECLICK_TO_ADD_BOOKMARK_TO_FWindow
             HelpProvider1.HelpNamespace = sProgramDir & "\" & myHelpFile
             HelpProvider1.SetHelpNavigator(Me, HelpNavigator.Topic)
             HelpProvider1.SetHelpKeyword(Me, "formulabuilder.html")
@@ -121,6 +122,7 @@ Public Class FormulaBuilderForm
     Private Sub FormulaBuilderForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             Timer1.Enabled = False
+            RemoveHandler fbApp.WindowBeforeDoubleClick, AddressOf DOUBLECLICK_TO_ADD_BOOKMARK_TO_FWindow
             ' Any shading still on from ShadeSelectedCell is put back before the form goes.
             GetFocusBAC()
             MenuAction.FRTFormOpened = False
@@ -1093,6 +1095,27 @@ Public Class FormulaBuilderForm
                 myInt = 0
 
             End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            fbApp.ScreenUpdating = True
+        End Try
+    End Sub
+
+    ' Selects the bookmark chosen in the list in the document.
+    Private Sub HighlightBookmarkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HighlightBookmarkButton.Click
+        Try
+            GetFocusBAC()
+            Dim myBookmark As String = BookmarkListBox.ListBox.SelectedItem
+            If myBookmark Is Nothing Then
+                Exit Sub
+            End If
+            If fbApp.ActiveDocument.Bookmarks.Exists(myBookmark) = False Then
+                MessageBox.Show("The selected Bookmark no longer exists.", "Bookmark Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                BookmarkListBox.Items.Clear()
+                RefreshBookmarks()
+                Exit Sub
+            End If
+            fbApp.ActiveDocument.Bookmarks(myBookmark).Select()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             fbApp.ScreenUpdating = True

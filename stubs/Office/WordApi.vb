@@ -80,6 +80,7 @@ End Enum
 Public Delegate Sub ApplicationEvents4_DocumentBeforeCloseEventHandler(Doc As Document, ByRef Cancel As Boolean)
 Public Delegate Sub ApplicationEvents4_DocumentBeforePrintEventHandler(Doc As Document, ByRef Cancel As Boolean)
 Public Delegate Sub ApplicationEvents4_DocumentBeforeSaveEventHandler(Doc As Document, ByRef SaveAsUI As Boolean, ByRef Cancel As Boolean)
+Public Delegate Sub ApplicationEvents4_WindowBeforeDoubleClickEventHandler(Sel As Selection, ByRef Cancel As Boolean)
 
 Public Interface Application
     Sub Activate()
@@ -92,6 +93,7 @@ Public Interface Application
     Event DocumentBeforeClose As ApplicationEvents4_DocumentBeforeCloseEventHandler
     Event DocumentBeforePrint As ApplicationEvents4_DocumentBeforePrintEventHandler
     Event DocumentBeforeSave As ApplicationEvents4_DocumentBeforeSaveEventHandler
+    Event WindowBeforeDoubleClick As ApplicationEvents4_WindowBeforeDoubleClickEventHandler
 End Interface
 
 Public Interface Document
@@ -105,6 +107,7 @@ Public Interface Bookmark
     ReadOnly Property Empty As Boolean
     ReadOnly Property Name As String
     ReadOnly Property Range As Range
+    Sub [Select]()
 End Interface
 Public Interface TabStop
 End Interface

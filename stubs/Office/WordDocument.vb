@@ -32,6 +32,7 @@ Public Class ApplicationClass
     Public Event DocumentBeforeClose As ApplicationEvents4_DocumentBeforeCloseEventHandler Implements Application.DocumentBeforeClose
     Public Event DocumentBeforePrint As ApplicationEvents4_DocumentBeforePrintEventHandler Implements Application.DocumentBeforePrint
     Public Event DocumentBeforeSave As ApplicationEvents4_DocumentBeforeSaveEventHandler Implements Application.DocumentBeforeSave
+    Public Event WindowBeforeDoubleClick As ApplicationEvents4_WindowBeforeDoubleClickEventHandler Implements Application.WindowBeforeDoubleClick
 
     Public Sub New()
         _doc = New DocumentClass(Me)
@@ -62,6 +63,13 @@ Public Class ApplicationClass
     Public Function RaiseDocumentBeforeClose() As Boolean
         Dim cancel As Boolean = False
         RaiseEvent DocumentBeforeClose(_doc, cancel)
+        Return cancel
+    End Function
+
+    ' Raised for a double-click in the document, with the selection it made.
+    Public Function RaiseWindowBeforeDoubleClick() As Boolean
+        Dim cancel As Boolean = False
+        RaiseEvent WindowBeforeDoubleClick(Selection, cancel)
         Return cancel
     End Function
 
@@ -909,6 +917,10 @@ Friend Class BookmarkImpl
             Return Mark()
         End Get
     End Property
+
+    Public Sub SelectMark() Implements Bookmark.Select
+        Mark().SelectRange()
+    End Sub
 End Class
 
 ' The document's bookmarks in name order, or those within a range.

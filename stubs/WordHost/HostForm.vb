@@ -1,6 +1,7 @@
 ' Stands in for Word's window: the add-in's ribbon tab (the groups and controls left visible, each
 ' raising its own events when used) above the document (paragraphs as lines, tables as grids whose
-' cells are selected by click and shift-click); Save, Print and Close raise Word's document events.
+' cells are selected by click and shift-click, a double-click raising Word's event); Save, Print and
+' Close raise Word's document events.
 Imports System.IO
 Imports Microsoft.Office.Tools.Ribbon
 Imports Word = Microsoft.Office.Interop.Word
@@ -17,6 +18,7 @@ Friend Class HostForm
     Private _ribbonSeen As String
     Private _docSeen As String
     Private _anchor As Tuple(Of Word.Table, Integer, Integer)
+    Private _lastPress As Tuple(Of Word.Table, Integer, Integer, Integer)
 
     Sub New(app As Word.ApplicationClass, file As String)
         _app = app
@@ -265,7 +267,8 @@ Friend Class HostForm
             For c = 1 To cols
                 Dim text = t.Cell(r, c).Range.Text
                 g.Rows(i).Cells(c - 1).Value = text.Substring(0, text.Length - 2)
-                If selected.Contains(r & "," & c) Then g.Rows(i).Cells(c - 1).Style.BackColor = Color.LightSkyBlue
+                ' Also when the grid itself selects it (a second click on the selected cell).
+                If selected.Contains(r & "," & c) Then g.Rows(i).Cells(c - 1).Style.BackColor = Color.LightSkyBlue : g.Rows(i).Cells(c - 1).Style.SelectionBackColor = Color.LightSkyBlue
             Next
         Next
         g.Width = g.RowHeadersWidth + 3 + Enumerable.Range(0, cols).Sum(Function(c) Math.Max(g.Columns(c).GetPreferredWidth(DataGridViewAutoSizeColumnMode.AllCells, True), 60))
@@ -275,8 +278,17 @@ Friend Class HostForm
                 If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
                 Dim r = e.RowIndex + 1, c = e.ColumnIndex + 1
                 Dim sel = CType(_app.Selection, Word.SelectionClass)
+                ' The grid is rebuilt after a click, so a double-click is two presses on one cell in time.
+                Dim twice = _lastPress IsNot Nothing AndAlso _lastPress.Item1 Is t AndAlso _lastPress.Item2 = r AndAlso
+                    _lastPress.Item3 = c AndAlso Environment.TickCount - _lastPress.Item4 <= SystemInformation.DoubleClickTime
+                _lastPress = If(twice, Nothing, Tuple.Create(t, r, c, Environment.TickCount))
                 If (ModifierKeys And Keys.Shift) <> 0 AndAlso _anchor IsNot Nothing AndAlso _anchor.Item1 Is t Then
                     Act(Sub() sel.SelectCells(t, _anchor.Item2, _anchor.Item3, r, c))
+                ElseIf twice Then
+                    Act(Sub()
+                            sel.SelectCell(t, r, c)
+                            _app.RaiseWindowBeforeDoubleClick()
+                        End Sub)
                 Else
                     _anchor = Tuple.Create(t, r, c)
                     Act(Sub() sel.SelectCell(t, r, c))

@@ -4,9 +4,15 @@ Imports Xunit
 ''' <summary>The jobs on the document as a whole: buy, help, pages, lines and the document events.</summary>
 Public Class DocumentJobTests
 
-    Private Shared Function OpenedCount() As Integer
-        Threading.Thread.Sleep(300)
-        Return If(IO.File.Exists(Opened), IO.File.ReadAllLines(Opened).Length, 0)
+    ''' <summary>The programs started so far, waiting up to 5 s for at least atLeast of them.</summary>
+    Private Shared Function OpenedCount(Optional atLeast As Integer = 0) As Integer
+        Dim count = 0
+        For i = 1 To 50
+            Threading.Thread.Sleep(100)
+            count = If(IO.File.Exists(Opened), IO.File.ReadAllLines(Opened).Length, 0)
+            If count >= atLeast Then Exit For
+        Next
+        Return count
     End Function
 
     <Fact>
@@ -17,10 +23,11 @@ Public Class DocumentJobTests
         Click("BuyItButtonSmall")
         Click("BuyItButtonSmall2")
         Click("wdFTWHelp2")
-        Assert.Equal(before + 4, OpenedCount())
-        Dim programs = IO.File.ReadAllLines(Opened)
-        Assert.Equal(BuyPage, programs(before))
-        Assert.EndsWith("FRT_Accounting_Edition.chm", programs(before + 3))
+        Assert.Equal(before + 4, OpenedCount(before + 4))
+        ' The four programs run side by side, so their lines come in any order.
+        Dim programs = IO.File.ReadAllLines(Opened).Skip(before)
+        Assert.Equal(3, programs.Count(Function(p) p = BuyPage))
+        Assert.Single(programs, Function(p) p.EndsWith("FRT_Accounting_Edition.chm"))
         Assert.Empty(Messages)
     End Sub
 

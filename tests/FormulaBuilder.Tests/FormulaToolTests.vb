@@ -186,6 +186,61 @@ Public Class FormulaToolTests
         Assert.Equal(2, Messages.Count)
     End Sub
 
+    <Fact>
+    Public Sub FormulaBuilder_ADoubleClickedCellIsAddedWhileTheSettingIsOnAndTheFormOpen()
+        Dim doc = Open(Numbers)
+        Click("wdFormBuild")
+        Dim form = OpenForm("FormulaBuilderForm")
+        Dim doubleClick = Sub(choose As Action)
+                              Run(Sub()
+                                      choose()
+                                      App.RaiseWindowBeforeDoubleClick()
+                                  End Sub)
+                          End Sub
+        doubleClick(Sub() Sel().SelectCell(doc.Tables(1), 2, 2))
+        Press(form, "addButton")
+        doubleClick(Sub() Sel().SelectCell(doc.Tables(1), 3, 3))
+        Assert.Equal("=B2+C3", Formula(form))
+        doubleClick(Sub() Sel().SelectParagraph(1))
+        Try
+            Run(Sub() Formula_Builder_for_Microsoft_Word_2007.MySettings.Default.FB_Q1 = False)
+            doubleClick(Sub() Sel().SelectCell(doc.Tables(1), 2, 3))
+        Finally
+            Run(Sub() Formula_Builder_for_Microsoft_Word_2007.MySettings.Default.FB_Q1 = True)
+        End Try
+        Assert.Equal("=B2+C3", Formula(form))
+        ' Once the form is closed a double-click no longer reaches it.
+        Run(Sub() form.Close())
+        doubleClick(Sub() Sel().SelectCell(doc.Tables(1), 2, 2))
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub FormulaBuilder_HighlightBookmarkSelectsTheChosenBookmark()
+        Dim doc = Open(Numbers)
+        Run(Sub()
+                Sel().SelectCells(doc.Tables(1), 3, 2, 3, 3)
+                doc.Bookmarks.Add("Costs", App.Selection.Range)
+                Sel().SelectParagraph(1)
+            End Sub)
+        Click("wdFormBuild")
+        Dim form = OpenForm("FormulaBuilderForm")
+        Press(form, "BookmarkFunctionButton")
+        ChooseBookmark(form, "Costs", doubleClick:=False)
+        Press(form, "HighlightBookmarkButton")
+        Assert.Equal({"B3", "C3"}, Run(Function() Sel().Cells.Cast(Of Microsoft.Office.Interop.Word.Cell)().Select(Function(c) Chr(64 + c.ColumnIndex) & c.RowIndex).ToArray()))
+        Assert.Empty(Messages)
+
+        ' A bookmark deleted since the list was filled is reported and the list refreshed; with no
+        ' name chosen nothing happens.
+        Run(Sub() doc.Bookmarks("Costs").Delete())
+        Press(form, "HighlightBookmarkButton")
+        Assert.Equal({"Bookmark Error: The selected Bookmark no longer exists."}, Messages)
+        Assert.Empty(Run(Function() Find(Of ListBox)(form, "BookmarkListBox").Items))
+        Press(form, "HighlightBookmarkButton")
+        Assert.Single(Messages)
+    End Sub
+
     Private Shared Function Formula(form As Form) As String
         Return Run(Function() Find(Of TextBox)(form, "FormulaWindowTextBox").Text)
     End Function
