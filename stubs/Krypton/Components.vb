@@ -91,16 +91,6 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Sub
     End Class
 
-    Public Class KryptonContextMenuItemCollection
-        Inherits Collection(Of KryptonContextMenuItemBase)
-
-        Public Sub AddRange(ByVal itemArray As KryptonContextMenuItemBase())
-            For Each item As KryptonContextMenuItemBase In itemArray
-                Add(item)
-            Next
-        End Sub
-    End Class
-
     Public Class KryptonContextMenu
         Inherits Component
 
@@ -161,10 +151,10 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonContextMenuItems
         Inherits KryptonContextMenuItemBase
 
-        Private ReadOnly _items As New KryptonContextMenuItemCollection()
+        Private ReadOnly _items As New KryptonContextMenuCollection()
         Private _imageColumn As Boolean = True
 
-        Public ReadOnly Property Items As KryptonContextMenuItemCollection
+        Public ReadOnly Property Items As KryptonContextMenuCollection
             Get
                 Return _items
             End Get

@@ -302,12 +302,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Sub
 
         Private Sub ApplyPalette()
-            Dim f As Font = PaletteApply.FirstFont(StateNormal.Content.ShortText.Font, StateCommon.Content.ShortText.Font)
-            If f IsNot Nothing Then Font = f
-            Dim c As Color = PaletteApply.FirstColor(StateNormal.Content.ShortText.Color1, StateCommon.Content.ShortText.Color1)
-            If Not c.IsEmpty Then ForeColor = c
-            c = PaletteApply.FirstColor(StateNormal.Back.Color1, StateCommon.Back.Color1)
-            If Not c.IsEmpty Then BackColor = c
+            PaletteApply.ApplyTriple(Me, StateNormal, StateCommon)
         End Sub
     End Class
 
@@ -388,12 +383,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Sub
 
         Private Sub ApplyPalette()
-            Dim f As Font = PaletteApply.FirstFont(StateNormal.Content.ShortText.Font, StateCommon.Content.ShortText.Font)
-            If f IsNot Nothing Then Font = f
-            Dim c As Color = PaletteApply.FirstColor(StateNormal.Content.ShortText.Color1, StateCommon.Content.ShortText.Color1)
-            If Not c.IsEmpty Then ForeColor = c
-            c = PaletteApply.FirstColor(StateNormal.Back.Color1, StateCommon.Back.Color1)
-            If Not c.IsEmpty Then BackColor = c
+            PaletteApply.ApplyTriple(Me, StateNormal, StateCommon)
         End Sub
     End Class
 

@@ -29,20 +29,11 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     ''' <summary>Values of KryptonLabel and KryptonRadioButton: Text is the control's Text.</summary>
     Public Class LabelValues
-        Private ReadOnly _owner As Control
+        Inherits ButtonValues
 
         Friend Sub New(ByVal owner As Control)
-            _owner = owner
+            MyBase.New(owner)
         End Sub
-
-        Public Property Text As String
-            Get
-                Return _owner.Text
-            End Get
-            Set(ByVal value As String)
-                _owner.Text = value
-            End Set
-        End Property
     End Class
 
     ''' <summary>Values of KryptonHeader: Heading is the control's Text; Description and Image are
@@ -469,6 +460,16 @@ Namespace ComponentFactory.Krypton.Toolkit
     ' ----- applying a state to a control -----
 
     Friend Module PaletteApply
+
+        ''' <summary>A button's font, text colour and back colour from its states.</summary>
+        Sub ApplyTriple(ByVal button As Control, ByVal normal As PaletteTriple, ByVal common As PaletteTripleRedirect)
+            Dim f As Font = FirstFont(normal.Content.ShortText.Font, common.Content.ShortText.Font)
+            If f IsNot Nothing Then button.Font = f
+            Dim c As Color = FirstColor(normal.Content.ShortText.Color1, common.Content.ShortText.Color1)
+            If Not c.IsEmpty Then button.ForeColor = c
+            c = FirstColor(normal.Back.Color1, common.Back.Color1)
+            If Not c.IsEmpty Then button.BackColor = c
+        End Sub
 
         ''' <summary>The first font set (the more specific state first), or Nothing.</summary>
         Function FirstFont(ByVal ParamArray fonts As Font()) As Font
