@@ -179,6 +179,7 @@ Module CopyPasteFormulas
         Dim CopyTo2 As Integer = 0
         Dim myBlankCellCount As Integer = 0
         Dim myProgressBarTotal As Integer
+        Dim myProgressForm As ProgressForm = Nothing
 
         Try
             ' Outside a table this is an ordinary paste.
@@ -285,7 +286,7 @@ Module CopyPasteFormulas
             If PastedRowCells < 1 Then PastedRowCells = 1
             PrimeColumnCells = 1
             ' Call progress Form and set next GUI target location
-            Dim myProgressForm As New ProgressForm
+            myProgressForm = New ProgressForm
             myProgressBarTotal = 0
             ' Calculate the progress indicator maximum value
             myProgressBarTotal = PastedColumnCells * CopiedColumnCells * (PastedRowCells * CopiedRowCells)
@@ -354,6 +355,7 @@ Module CopyPasteFormulas
             myApp.ScreenUpdating = True
 
         Catch ex As Exception
+            If myProgressForm IsNot Nothing Then myProgressForm.Close()
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             myApp.ScreenUpdating = True
         End Try
@@ -458,7 +460,7 @@ Module CopyPasteFormulas
                     ' Two letters are read as first*26 + second, so AA is 27, and the sum is then
                     ' split back into two letters.
                     myCum1 = (myFirstCharOrd1 * 26) + mySecondCharOrd1 + myNewFieldCellRow1
-                    myFirstChar1 = Chr(Int((myCum1 - 1) / 26) + 64)
+                    myFirstChar1 = If(myCum1 < 27, "", Chr(Int((myCum1 - 1) / 26) + 64))
                     mySecondChar1 = Chr(myCum1 - (Int((myCum1 - 1) / 26) * 26) + 64)
                     myNewFieldFormula1 = myFirstChar1 & mySecondChar1 & CDbl(Right(FieldFormulaNew(IncCx2), Len(FieldFormulaNew(IncCx2)) - RowColumnAddress(IncCx2))) + myNewFieldCellCol1
                 End If
