@@ -683,7 +683,7 @@ Public Class FinancialTablesForm
                 End If
             ElseIf mySize < 9.1 Then
                 If mydecimals = "3" Then
-                    mytabsz = 28
+                    mytabsz = 38
                 ElseIf mydecimals = "2" Then
                     mytabsz = 33
                 ElseIf mydecimals = "1" Then
