@@ -589,6 +589,7 @@ Public Module MenuAction
         Dim Msg3 As DialogResult
         Msg1 = "Do you want to recalculate formulas in the selection?."
         Msg2 = "Recalculate Formulas"
+        If FRTFormOpened = True Then myFormLibrary.FRTActiveForm.TopMost = False
         Msg3 = MessageBox.Show(Msg1, Msg2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If FRTFormOpened = True Then myFormLibrary.FRTActiveForm.TopMost = True
         If Msg3 = DialogResult.No Then
