@@ -795,7 +795,7 @@ TestCellLeft:
                 For LoopCounter = 0 To TitleRowNumber - 2
                     If myTable.Cell(TitleRowNumber - 1 - _
                         LoopCounter, TitleColNumber).Range.Fields.Count > 0 Then
-                        myTest = InStr(myTable.Cell(TitleRowNumber - 1, _
+                        myTest = InStr(myTable.Cell(TitleRowNumber - 1 - LoopCounter, _
                                TitleColNumber).Range.Fields(1).Code.Text, "=")
                     Else
                         myTest = 0
