@@ -106,6 +106,8 @@ Public Class RecalcForm
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            oWordApp.ScreenUpdating = True
         End Try
 
     End Sub
@@ -146,6 +148,8 @@ Public Class RecalcForm
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            oWordApp.ScreenUpdating = True
         End Try
 
     End Sub
