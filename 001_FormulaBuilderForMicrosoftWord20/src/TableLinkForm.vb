@@ -171,7 +171,7 @@ Partial Friend Class TableLinkForm
             TableNameTextBox.Enabled = True
 
             'REFOCUS BACK ON THE CELL
-            theCell.Select()
+            If theCell IsNot Nothing Then theCell.Select()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
