@@ -145,8 +145,7 @@ Public Class CellAddressForm
     ''' <remarks></remarks>
     Private Sub RefreshButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
 
-        ' Nothing is changed when the selection is outside a table, so both fields keep their
-        ' previous values.
+        ' When the selection is outside a table, both fields show the not-in-table text.
         Try
             'Is there a selection in the active document?  Catch exceptional events.
             If ah.Selection.Information(Microsoft.Office.Interop.Word.WdInformation.wdWithInTable) = True Then
@@ -191,6 +190,11 @@ Public Class CellAddressForm
                     TableNameTextBox.Text = Common.CellNotInTable
 
                 End If
+
+            Else
+
+                TableNameTextBox.Text = Common.CellNotInTable
+                CellAddressTextBox.Text = Common.CellNotInTable
 
             End If
 
