@@ -520,7 +520,7 @@ Partial Public Class FinancialTablesForm
                 End If
             ElseIf new_texthight < 9.1 Then
                 If userform_decimalplaces = "3" Then
-                    TextSize = 28
+                    TextSize = 38
                 ElseIf userform_decimalplaces = "2" Then
                     TextSize = 33
                 ElseIf userform_decimalplaces = "1" Then
