@@ -30,6 +30,7 @@ Module PictureConverter
             z = New Bitmap(zeImage)
         End If
         Dim ZePackage As New NativeStructs.BitmapPictureDesc(z)
+        If z IsNot zeImage Then z.Dispose()
         ' With fOwn True, the OLE picture owns the GDI handle from GetHbitmap and frees it when
         ' released, so callers must not delete it.
         Return OleCreatePictureIndirect(ZePackage, InterfaceGuid, True)
