@@ -808,11 +808,13 @@ Public Class NumericFormatForm
         Try
             objApplication.ScreenUpdating = False
             If objApplication.Selection.Range.Information(Word.WdInformation.wdWithInTable) = False Then
+                objApplication.ScreenUpdating = True
                 NotInTableMessage()
                 Exit Sub
             End If
             DecimalsComboBox_Click()
             If SelectTableAllwed = False Then
+                objApplication.ScreenUpdating = True
                 UndoButton2_Click()
                 Exit Sub
             End If
