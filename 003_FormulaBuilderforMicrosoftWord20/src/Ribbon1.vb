@@ -14,10 +14,10 @@ Public Class Ribbon1
             NumericDropDown.Label = ""
             DecimalDropDown.Label = ""
             NumericStringBox.Label = ""
-            FunctionDropDown.SelectedItem.Label = My.Settings.MenuFunction
-            NumericDropDown.SelectedItem.Label = My.Settings.NumericFormat_Menu
+            SelectDropDownItem(FunctionDropDown, My.Settings.MenuFunction)
+            SelectDropDownItem(NumericDropDown, My.Settings.NumericFormat_Menu)
 
-            DecimalDropDown.SelectedItem.Label = My.Settings.DecimalSetting_Menu
+            SelectDropDownItem(DecimalDropDown, My.Settings.DecimalSetting_Menu)
 
             ' The string is restored as stored rather than rebuilt, so a Custom string survives
             ' between sessions.
@@ -27,6 +27,19 @@ Public Class Ribbon1
 
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Selects the item whose label equals the given label. Leaves the selection as it is if no
+    ''' item matches.
+    ''' </summary>
+    Private Sub SelectDropDownItem(ByVal dropDown As RibbonDropDown, ByVal label As String)
+        For Each item As RibbonDropDownItem In dropDown.Items
+            If item.Label = label Then
+                dropDown.SelectedItem = item
+                Exit For
+            End If
+        Next
     End Sub
 
     ''' <summary>
