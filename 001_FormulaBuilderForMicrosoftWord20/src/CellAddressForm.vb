@@ -68,8 +68,7 @@ Public Class CellAddressForm
 
     Private Sub RefreshButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
         Try
-            ' Outside a table nothing is changed, so the boxes keep whatever the last refresh
-            ' showed.
+            ' Outside a table both boxes show N/A, as at load.
             If myWordApplication.Selection.Information(Microsoft.Office.Interop.Word.WdInformation.wdWithInTable) = True Then
                 If myWordApplication.Selection.Cells.Count = 1 Then
                     myWordApplication.ScreenUpdating = False
@@ -88,6 +87,9 @@ Public Class CellAddressForm
                     CellAddressTextBox.Text = "Multiple Cells Selected"
                     TableNameTextBox.Text = "N/A"
                 End If
+            Else
+                TableNameTextBox.Text = "N/A"
+                CellAddressTextBox.Text = "N/A"
             End If
             myWordApplication.ScreenUpdating = True
             ' Focus goes back to Word so that typing lands in the document while this window stays
