@@ -734,11 +734,13 @@ Public Class NumericFormatForm
             ' Undo works on the table holding the current selection, so the user must first click
             ' inside the table that was formatted.
             If myApplication.Selection.Range.Information(Word.WdInformation.wdWithInTable) = False Then
+                myApplication.ScreenUpdating = True
                 Call AdvisorySelect()
                 Exit Sub
             Else
                 Call CheckSelectionRange()
                 If myRangeCount = False Then
+                    myApplication.ScreenUpdating = True
                     Call AdvisorySelectAgain()
                     Exit Sub
                 Else
