@@ -148,7 +148,7 @@ Partial Friend NotInheritable Class TableLinkForm
             InsertTableLinkButton.Visible = False
             LinkToTableCellAddressTextBox.Text = "Not a table" & Chr(0)
             TableNameTextBox.Enabled = True
-            TableStartCell.Select()
+            If TableStartCell IsNot Nothing Then TableStartCell.Select()
         Catch myError As Exception
             MessageBox.Show(myError.Message, "Formula Builder", MessageBoxButtons.OK, MessageBoxIcon.Error)
             TableWordApplication.ScreenUpdating = True
