@@ -204,6 +204,7 @@ Module ConvertAndUpdateFormulas
             End If
 
         Catch ex As Exception
+            If myFormLibrary.myProgressForm IsNot Nothing Then myFormLibrary.myProgressForm.Close()
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, _
                        MessageBoxIcon.Error)
         End Try
@@ -241,7 +242,9 @@ Module ConvertAndUpdateFormulas
 
             ' The loops before this call selected single fields, so the original selection was
             ' restored above. Fields.Update below works on whatever is selected.
+            If MenuAction.FRTFormOpened = True Then myFormLibrary.FRTActiveForm.TopMost = False
             myAlert = MessageBox.Show(UpdateAlert, TitleBar, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            If MenuAction.FRTFormOpened = True Then myFormLibrary.FRTActiveForm.TopMost = True
 
             'If Yes then it runs the update cycle 3 times
             If (myAlert = DialogResult.Yes) Then
