@@ -49,6 +49,13 @@ Public Class CopyFormatTableTests
         Assert.Equal("34", CellText(2, 4))
         Assert.Equal("=A3+B3*C3", CellCode(3, 4))
         Assert.Empty(Messages)
+        ' A two-letter column moved left past AA becomes one letter.
+        doc = Open(String.Join("|", Enumerable.Range(1, 27)) & vbLf & New String("|"c, 26) & "{=AA1*2}")
+        Run(Sub() Sel().SelectCell(doc.Tables(1), 2, 27))
+        Click("wdSpecialCopy")
+        Run(Sub() Sel().SelectCell(doc.Tables(1), 2, 26))
+        Click("wdSpecialPaste")
+        Assert.Equal("=Z1*2", CellCode(2, 26))
     End Sub
 
     <Fact>
@@ -82,6 +89,12 @@ Public Class CopyFormatTableTests
         Assert.Contains(Messages, Function(m) m.Contains("B4 - n/a"))
         Assert.Equal("n/a", CellText(4, 2))
 
+        ' Undo outside the table only asks for the table, and Word redraws again.
+        Run(Sub() Sel().SelectParagraph(1))
+        Press(form, "UndoButton1")
+        Assert.Contains(Messages, Function(m) m.Contains("Please click anywhere in the table"))
+        Assert.True(App.ScreenUpdating)
+        Run(Sub() Sel().SelectCell(doc.Tables(1), 2, 2))
         Press(form, "UndoButton1")
         Assert.Equal("1,200", CellText(2, 2))
         Assert.Equal("(50)", CellText(3, 2))

@@ -174,6 +174,7 @@ Public Class FormulaToolTests
         Dim link = OpenForm("TableLinkForm")
         Assert.Equal("N/A", Find(Of TextBox)(link, "TableNameTextBox").Text)
         Assert.False(Run(Function() Find(Of Button)(link, "AssignTableNameButton").Enabled))
+        Press(link, "RefreshButton")
         Run(Sub() link.Close())
         Run(Sub() Sel().SelectCell(doc.Tables(1), 3, 2))
         Click("wdFTWLink")

@@ -24,6 +24,9 @@ Public Class TableJobTests
         Run(Sub() Sel().SelectCells(doc.Tables(1), 2, 2, 3, 3))
         Press(form, "RefreshButton")
         Assert.Equal("Multiple Cells Selected", Find(Of TextBox)(form, "CellAddressTextBox").Text)
+        Run(Sub() Sel().SelectParagraph(1))
+        Press(form, "RefreshButton")
+        Assert.Equal("N/A", Find(Of TextBox)(form, "CellAddressTextBox").Text)
 
         Run(Sub() form.Close())
         Run(Sub() Sel().SelectParagraph(1))
@@ -94,6 +97,12 @@ Public Class TableJobTests
         Click("QuickSumButton")
         Assert.Null(CellCode(2, 4))
         Assert.Single(Messages, Function(m) m.Contains("1-Click Formula only works automatically"))
+
+        ' A run of formulas ends at a field that is no formula, such as a page number.
+        doc = Open("Item|Q1" & vbLf & "Page|{PAGE}" & vbLf & "A|{=2}" & vbLf & "B|{=3}" & vbLf & "Total|")
+        Run(Sub() Sel().SelectCell(doc.Tables(1), 5, 2))
+        Click("QuickSumButton")
+        Assert.Equal("=SUM(B3:B4) \# ""0""", CellCode(5, 2))
     End Sub
 
     <Fact>
