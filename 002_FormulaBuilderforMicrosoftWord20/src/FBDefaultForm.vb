@@ -73,7 +73,7 @@ Public Class FBDefaultForm
 
             FB_TextBox.Text = SettingsAccess.GetSettings().NumericString_FB
             ' The fifth number-format item enables free text in FB_TextBox and hides the decimal
-            ' choice. Other items derive the text from Labels.
+            ' choice. Other items derive the text from myNumFormatArray.
             If FB_NFDropDown.Text = ResourceDecoder.DecryptString(708589730) Then
                 FB_DFDropDown.Visible = False
                 FB_DF_Label.Visible = False
@@ -154,11 +154,11 @@ Public Class FBDefaultForm
     End Sub
 #Region "Number Format"
     ''' <summary>
-    ''' Derives the format string from the two drop buttons. InitLabels runs first on every call, so
-    ''' Labels is filled before it is indexed. The row is the format item (0–3), and the column is
-    ''' Val of the decimal text. For example, the second format item with decimal text "2" reads
-    ''' Labels(1, 2). Val returns 0 for text that does not start with a number. An index outside
-    ''' Labels throws, and the Catch below reports it.
+    ''' Derives the format string from the two drop buttons. myNumDecArray runs first on every call,
+    ''' so myNumFormatArray is filled before it is indexed. The row is the format item (0–3), and the
+    ''' column is Val of the decimal text. For example, the second format item with decimal text "2"
+    ''' reads myNumFormatArray(1, 2). Val returns 0 for text that does not start with a number. An
+    ''' index outside myNumFormatArray throws, and the Catch below reports it.
     ''' </summary>
     Private Sub Select_Number()
 
