@@ -7,64 +7,64 @@ Partial Public Class DefaultForm
 #Region "Form EventHandlers"
 
     ''' <summary>
-    ''' Maps the theme name shown on GetDropButton7 to a palette mode, stores both the mode and the
+    ''' Maps the theme name shown on FADropDown to a palette mode, stores both the mode and the
     ''' name, saves, and then applies the mode. The button text must equal one of the decoded names
     ''' exactly. If it matches none, the previous FormAppearance is saved and re-applied unchanged.
     ''' </summary>
     Private Sub ApplyFormAppearance()
         Try
 
-            ' GetDropButton7().Text is read again for each branch, so nothing may change it while
+            ' FADropDown.Text is read again for each branch, so nothing may change it while
             ' this chain runs.
-            If GetDropButton7.Text = ResourceDecoder.DecryptString(708587330) Then
+            If FADropDown.Text = ResourceDecoder.DecryptString(708587330) Then
 
                 SettingsAccess.GetSettings().FormAppearance = PaletteModeManager.Office2010Blue
                 SettingsAccess.GetSettings().FormAppearanceText = ResourceDecoder.DecryptString(708587330)
 
-            ElseIf GetDropButton7.Text = ResourceDecoder.DecryptString(708587389) Then
+            ElseIf FADropDown.Text = ResourceDecoder.DecryptString(708587389) Then
 
                 SettingsAccess.GetSettings().FormAppearance = PaletteModeManager.Office2010Silver
                 SettingsAccess.GetSettings().FormAppearanceText = ResourceDecoder.DecryptString(708587389)
 
-            ElseIf GetDropButton7.Text = ResourceDecoder.DecryptString(708587286) Then
+            ElseIf FADropDown.Text = ResourceDecoder.DecryptString(708587286) Then
 
-                GetManager.GlobalPalette = GlobalPalette
+                KryptonManager1.GlobalPalette = GlobalPalette
 
                 SettingsAccess.GetSettings().FormAppearance = PaletteModeManager.Custom
                 SettingsAccess.GetSettings().FormAppearanceText = ResourceDecoder.DecryptString(708587286)
 
-            ElseIf GetDropButton7.Text = ResourceDecoder.DecryptString(708587312) Then
+            ElseIf FADropDown.Text = ResourceDecoder.DecryptString(708587312) Then
 
 
                 SettingsAccess.GetSettings().FormAppearance = PaletteModeManager.Office2007Blue
                 SettingsAccess.GetSettings().FormAppearanceText = ResourceDecoder.DecryptString(708587312)
 
-            ElseIf GetDropButton7.Text = ResourceDecoder.DecryptString(708587307) Then
+            ElseIf FADropDown.Text = ResourceDecoder.DecryptString(708587307) Then
 
 
                 SettingsAccess.GetSettings().FormAppearance = PaletteModeManager.Office2007Silver
                 SettingsAccess.GetSettings().FormAppearanceText = ResourceDecoder.DecryptString(708587307)
 
-            ElseIf GetDropButton7.Text = ResourceDecoder.DecryptString(708587204) Then
+            ElseIf FADropDown.Text = ResourceDecoder.DecryptString(708587204) Then
 
 
                 ' Same order as the other custom themes: the palette is set first, then the mode.
-                GetManager.GlobalPalette = PaletteTwo
+                KryptonManager1.GlobalPalette = PaletteTwo
 
                 SettingsAccess.GetSettings().FormAppearance = PaletteModeManager.Custom
                 SettingsAccess.GetSettings().FormAppearanceText = ResourceDecoder.DecryptString(708587204)
 
-            ElseIf GetDropButton7.Text = ResourceDecoder.DecryptString(708587262) Then
+            ElseIf FADropDown.Text = ResourceDecoder.DecryptString(708587262) Then
 
 
                 SettingsAccess.GetSettings().FormAppearance = PaletteModeManager.ProfessionalOffice2003
                 SettingsAccess.GetSettings().FormAppearanceText = ResourceDecoder.DecryptString(708587262)
 
-            ElseIf GetDropButton7.Text = ResourceDecoder.DecryptString(708587137) Then
+            ElseIf FADropDown.Text = ResourceDecoder.DecryptString(708587137) Then
 
 
                 ' Same order as the other custom themes: the palette is set first, then the mode.
-                GetManager.GlobalPalette = PaletteThree
+                KryptonManager1.GlobalPalette = PaletteThree
                 SettingsAccess.GetSettings().FormAppearance = PaletteModeManager.Custom
                 SettingsAccess.GetSettings().FormAppearanceText = ResourceDecoder.DecryptString(708587137)
             End If
@@ -72,7 +72,7 @@ Partial Public Class DefaultForm
             SettingsAccess.GetSettings().Save()
             ' The mode is taken back from the settings rather than from a local value, so the
             ' window always shows what was just saved.
-            GetManager.GlobalPaletteMode = SettingsAccess.GetSettings().FormAppearance
+            KryptonManager1.GlobalPaletteMode = SettingsAccess.GetSettings().FormAppearance
         Catch ex As Exception
             ' Errors are reported in a message box and not rethrown, so a failed theme change
             ' leaves the form open with the old palette.
@@ -85,12 +85,12 @@ Partial Public Class DefaultForm
 
     ''' <summary>
     ''' Refreshes the format group whose drop button has focus. It shows or hides the decimal picker
-    ''' and fills that group's preview box from TableFormulaModule.Labels. If none of the six drop
-    ''' buttons has focus, only InitLabels runs.
+    ''' and fills that group's preview box from OtherMacros.myNumFormatArray. If none of the six
+    ''' drop buttons has focus, only myNumDecArray runs.
     ''' </summary>
     Private Sub RefreshFieldState()
-        Dim ActiveControl As String = Nothing
-        Dim aCSel As String = Nothing
+        Dim FormatText As String = Nothing
+        Dim DecimalText As String = Nothing
         Dim NString As String = Nothing
 
         Try
@@ -100,106 +100,106 @@ Partial Public Class DefaultForm
 
             ' Focus decides which of the three groups is refreshed. The menu handlers rely on the
             ' drop button still holding focus while its item is clicked.
-            If GetDropButton1.Focused Or GetDropButton2.Focused Then
-                ActiveControl = GetDropButton1.Text
-                aCSel = GetDropButton2.Text
+            If FB_NFDropDown.Focused Or FB_DFDropDown.Focused Then
+                FormatText = FB_NFDropDown.Text
+                DecimalText = FB_DFDropDown.Text
 
 
                 ' With this format the decimal picker and its label are hidden, and the text box
                 ' is left editable for free entry. Its current text is neither overwritten nor
                 ' saved here.
-                If ActiveControl = ResourceDecoder.DecryptString(708589730) Then
-                    GetDropButton2.Visible = False
-                    GetLabel2.Visible = False
-                    GetTextBox6.Enabled = True
+                If FormatText = ResourceDecoder.DecryptString(708589730) Then
+                    FB_DFDropDown.Visible = False
+                    FB_DF_Label.Visible = False
+                    FB_TextBox.Enabled = True
                 Else
-                    GetDropButton2.Visible = True
-                    GetLabel2.Visible = True
-                    GetTextBox6.Enabled = False
+                    FB_DFDropDown.Visible = True
+                    FB_DF_Label.Visible = True
+                    FB_TextBox.Enabled = False
 
-                    If ActiveControl = ResourceDecoder.DecryptString(708589649) Then
+                    If FormatText = ResourceDecoder.DecryptString(708589649) Then
                         ' Row 0 to 3 comes from the format and the column from the decimal text.
-                        ' Val("2") gives 2, so this reads Labels(0, 2). Text with no leading
+                        ' Val("2") gives 2, so this reads myNumFormatArray(0, 2). Text with no leading
                         ' digits gives Val 0, so column 0 is used. A column outside the array
                         ' throws, and the Catch below reports it.
-                        NString = OtherMacros.myNumFormatArray(0, CInt(Val(aCSel)))
-                    ElseIf ActiveControl = ResourceDecoder.DecryptString(708589662) Then
-                        NString = OtherMacros.myNumFormatArray(1, CInt(Val(aCSel)))
-                    ElseIf ActiveControl = ResourceDecoder.DecryptString(708589642) Then
-                        NString = OtherMacros.myNumFormatArray(2, CInt(Val(aCSel)))
-                    ElseIf ActiveControl = ResourceDecoder.DecryptString(708589693) Then
-                        NString = OtherMacros.myNumFormatArray(3, CInt(Val(aCSel)))
+                        NString = OtherMacros.myNumFormatArray(0, CInt(Val(DecimalText)))
+                    ElseIf FormatText = ResourceDecoder.DecryptString(708589662) Then
+                        NString = OtherMacros.myNumFormatArray(1, CInt(Val(DecimalText)))
+                    ElseIf FormatText = ResourceDecoder.DecryptString(708589642) Then
+                        NString = OtherMacros.myNumFormatArray(2, CInt(Val(DecimalText)))
+                    ElseIf FormatText = ResourceDecoder.DecryptString(708589693) Then
+                        NString = OtherMacros.myNumFormatArray(3, CInt(Val(DecimalText)))
                     End If
 
                     ' If the format text matches none of the four names, NString is still Nothing
                     ' and the box is cleared.
-                    GetTextBox6.Text = NString
-                    SettingsAccess.GetSettings().NumericString_FB = GetTextBox6.Text
+                    FB_TextBox.Text = NString
+                    SettingsAccess.GetSettings().NumericString_FB = FB_TextBox.Text
                 End If
 
-            ElseIf GetDropButton3.Focused Or GetDropButton4.Focused Then
+            ElseIf NF_NFDropDown.Focused Or NF_DFDropDown.Focused Then
 
-                ActiveControl = GetDropButton3.Text
-                aCSel = GetDropButton4.Text
+                FormatText = NF_NFDropDown.Text
+                DecimalText = NF_DFDropDown.Text
 
 
-                ' Same layout and lookup as the first group, applied to GetDropButton3 and
-                ' GetDropButton4 with GetTextBox5.
-                If ActiveControl = ResourceDecoder.DecryptString(708589730) Then
-                    GetDropButton4.Visible = False
-                    GetLabel4.Visible = False
-                    GetTextBox5.Enabled = True
+                ' Same layout and lookup as the first group, applied to NF_NFDropDown and
+                ' NF_DFDropDown with NF_TextBox.
+                If FormatText = ResourceDecoder.DecryptString(708589730) Then
+                    NF_DFDropDown.Visible = False
+                    NF_DF_Label.Visible = False
+                    NF_TextBox.Enabled = True
                 Else
-                    GetDropButton4.Visible = True
-                    GetLabel4.Visible = True
-                    GetTextBox5.Enabled = False
+                    NF_DFDropDown.Visible = True
+                    NF_DF_Label.Visible = True
+                    NF_TextBox.Enabled = False
 
-                    If ActiveControl = ResourceDecoder.DecryptString(708589649) Then
-                        NString = OtherMacros.myNumFormatArray(0, CInt(Val(aCSel)))
-                    ElseIf ActiveControl = ResourceDecoder.DecryptString(708589662) Then
-                        NString = OtherMacros.myNumFormatArray(1, CInt(Val(aCSel)))
-                    ElseIf ActiveControl = ResourceDecoder.DecryptString(708589642) Then
-                        NString = OtherMacros.myNumFormatArray(2, CInt(Val(aCSel)))
-                    ElseIf ActiveControl = ResourceDecoder.DecryptString(708589693) Then
-                        NString = OtherMacros.myNumFormatArray(3, CInt(Val(aCSel)))
+                    If FormatText = ResourceDecoder.DecryptString(708589649) Then
+                        NString = OtherMacros.myNumFormatArray(0, CInt(Val(DecimalText)))
+                    ElseIf FormatText = ResourceDecoder.DecryptString(708589662) Then
+                        NString = OtherMacros.myNumFormatArray(1, CInt(Val(DecimalText)))
+                    ElseIf FormatText = ResourceDecoder.DecryptString(708589642) Then
+                        NString = OtherMacros.myNumFormatArray(2, CInt(Val(DecimalText)))
+                    ElseIf FormatText = ResourceDecoder.DecryptString(708589693) Then
+                        NString = OtherMacros.myNumFormatArray(3, CInt(Val(DecimalText)))
                     End If
 
-                    GetTextBox5.Text = NString
-                    SettingsAccess.GetSettings().NumericString_NF = GetTextBox5.Text
+                    NF_TextBox.Text = NString
+                    SettingsAccess.GetSettings().NumericString_NF = NF_TextBox.Text
                     ' Of the three groups, only this one writes the settings file from inside
                     ' RefreshFieldState.
                     SettingsAccess.GetSettings().Save()
                 End If
 
-            ElseIf GetDropButton5.Focused Or GetDropButton6.Focused Then
+            ElseIf TL_NFDropDown.Focused Or TL_DFDropDown.Focused Then
 
-                ActiveControl = GetDropButton5.Text
-                aCSel = GetDropButton6.Text
+                FormatText = TL_NFDropDown.Text
+                DecimalText = TL_DFDropDown.Text
 
 
-                ' Same layout and lookup as the first group, applied to GetDropButton5 and
-                ' GetDropButton6 with GetTextBox7.
-                If ActiveControl = ResourceDecoder.DecryptString(708589730) Then
-                    GetDropButton6.Visible = False
-                    GetLabel6.Visible = False
-                    GetTextBox4.Enabled = True
+                ' Same layout and lookup as the first group, applied to TL_NFDropDown and
+                ' TL_DFDropDown with TL_TextBox.
+                If FormatText = ResourceDecoder.DecryptString(708589730) Then
+                    TL_DFDropDown.Visible = False
+                    TL_DF_Label.Visible = False
+                    TL_TextBox.Enabled = True
                 Else
-                    GetDropButton6.Visible = True
-                    GetLabel6.Visible = True
-                    GetTextBox4.Enabled = False
+                    TL_DFDropDown.Visible = True
+                    TL_DF_Label.Visible = True
+                    TL_TextBox.Enabled = False
 
-                    If ActiveControl = ResourceDecoder.DecryptString(708589649) Then
-                        NString = OtherMacros.myNumFormatArray(0, CInt(Val(aCSel)))
-                    ElseIf ActiveControl = ResourceDecoder.DecryptString(708589662) Then
-                        NString = OtherMacros.myNumFormatArray(1, CInt(Val(aCSel)))
-                    ElseIf ActiveControl = ResourceDecoder.DecryptString(708589642) Then
-                        NString = OtherMacros.myNumFormatArray(2, CInt(Val(aCSel)))
-                    ElseIf ActiveControl = ResourceDecoder.DecryptString(708589693) Then
-                        NString = OtherMacros.myNumFormatArray(3, CInt(Val(aCSel)))
+                    If FormatText = ResourceDecoder.DecryptString(708589649) Then
+                        NString = OtherMacros.myNumFormatArray(0, CInt(Val(DecimalText)))
+                    ElseIf FormatText = ResourceDecoder.DecryptString(708589662) Then
+                        NString = OtherMacros.myNumFormatArray(1, CInt(Val(DecimalText)))
+                    ElseIf FormatText = ResourceDecoder.DecryptString(708589642) Then
+                        NString = OtherMacros.myNumFormatArray(2, CInt(Val(DecimalText)))
+                    ElseIf FormatText = ResourceDecoder.DecryptString(708589693) Then
+                        NString = OtherMacros.myNumFormatArray(3, CInt(Val(DecimalText)))
                     End If
 
-                    GetTextBox4.Text = NString
-                    SettingsAccess.GetSettings().NumericString_TL = GetTextBox4.Text
+                    TL_TextBox.Text = NString
+                    SettingsAccess.GetSettings().NumericString_TL = TL_TextBox.Text
                 End If
             End If
 
@@ -220,17 +220,17 @@ Partial Public Class DefaultForm
     ''' focus, along with the matching _FB, _NF or _TL setting. If none has focus, nothing is
     ''' stored.
     ''' </summary>
-    Private Sub OnNumericFormatOneChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AppearanceOnItem.Click
+    Private Sub OnNumericFormatOneChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem1.Click
         Try
-            If GetDropButton1.Focused Then
-                GetDropButton1.Text = AppearanceOnItem.Text
-                SettingsAccess.GetSettings().NumericFormat_FB = GetDropButton1.Text
-            ElseIf GetDropButton3.Focused Then
-                GetDropButton3.Text = AppearanceOnItem.Text
-                SettingsAccess.GetSettings().NumericFormat_NF = GetDropButton3.Text
-            ElseIf GetDropButton5.Focused Then
-                GetDropButton5.Text = AppearanceOnItem.Text
-                SettingsAccess.GetSettings().NumericFormat_TL = GetDropButton5.Text
+            If FB_NFDropDown.Focused Then
+                FB_NFDropDown.Text = KryptonContextMenuItem1.Text
+                SettingsAccess.GetSettings().NumericFormat_FB = FB_NFDropDown.Text
+            ElseIf NF_NFDropDown.Focused Then
+                NF_NFDropDown.Text = KryptonContextMenuItem1.Text
+                SettingsAccess.GetSettings().NumericFormat_NF = NF_NFDropDown.Text
+            ElseIf TL_NFDropDown.Focused Then
+                TL_NFDropDown.Text = KryptonContextMenuItem1.Text
+                SettingsAccess.GetSettings().NumericFormat_TL = TL_NFDropDown.Text
             End If
 
             ' This runs after the new text is set, because RefreshFieldState reads the format from
@@ -244,19 +244,19 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same routing as OnNumericFormatOneChanged, using FormatOneItem.
+    ''' Same routing as OnNumericFormatOneChanged, using KryptonContextMenuItem2.
     ''' </summary>
-    Private Sub OnNumericFormatTwoChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormatOneItem.Click
+    Private Sub OnNumericFormatTwoChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem2.Click
         Try
-            If GetDropButton1.Focused Then
-                GetDropButton1.Text = FormatOneItem.Text
-                SettingsAccess.GetSettings().NumericFormat_FB = GetDropButton1.Text
-            ElseIf GetDropButton3.Focused Then
-                GetDropButton3.Text = FormatOneItem.Text
-                SettingsAccess.GetSettings().NumericFormat_NF = GetDropButton3.Text
-            ElseIf GetDropButton5.Focused Then
-                GetDropButton5.Text = FormatOneItem.Text
-                SettingsAccess.GetSettings().NumericFormat_TL = GetDropButton5.Text
+            If FB_NFDropDown.Focused Then
+                FB_NFDropDown.Text = KryptonContextMenuItem2.Text
+                SettingsAccess.GetSettings().NumericFormat_FB = FB_NFDropDown.Text
+            ElseIf NF_NFDropDown.Focused Then
+                NF_NFDropDown.Text = KryptonContextMenuItem2.Text
+                SettingsAccess.GetSettings().NumericFormat_NF = NF_NFDropDown.Text
+            ElseIf TL_NFDropDown.Focused Then
+                TL_NFDropDown.Text = KryptonContextMenuItem2.Text
+                SettingsAccess.GetSettings().NumericFormat_TL = TL_NFDropDown.Text
             End If
 
             RefreshFieldState()
@@ -268,19 +268,19 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same routing as OnNumericFormatOneChanged, using FormatTwoItem.
+    ''' Same routing as OnNumericFormatOneChanged, using KryptonContextMenuItem3.
     ''' </summary>
-    Private Sub OnNumericFormatThreeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormatTwoItem.Click
+    Private Sub OnNumericFormatThreeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem3.Click
         Try
-            If GetDropButton1.Focused Then
-                GetDropButton1.Text = FormatTwoItem.Text
-                SettingsAccess.GetSettings().NumericFormat_FB = GetDropButton1.Text
-            ElseIf GetDropButton3.Focused Then
-                GetDropButton3.Text = FormatTwoItem.Text
-                SettingsAccess.GetSettings().NumericFormat_NF = GetDropButton3.Text
-            ElseIf GetDropButton5.Focused Then
-                GetDropButton5.Text = FormatTwoItem.Text
-                SettingsAccess.GetSettings().NumericFormat_TL = GetDropButton5.Text
+            If FB_NFDropDown.Focused Then
+                FB_NFDropDown.Text = KryptonContextMenuItem3.Text
+                SettingsAccess.GetSettings().NumericFormat_FB = FB_NFDropDown.Text
+            ElseIf NF_NFDropDown.Focused Then
+                NF_NFDropDown.Text = KryptonContextMenuItem3.Text
+                SettingsAccess.GetSettings().NumericFormat_NF = NF_NFDropDown.Text
+            ElseIf TL_NFDropDown.Focused Then
+                TL_NFDropDown.Text = KryptonContextMenuItem3.Text
+                SettingsAccess.GetSettings().NumericFormat_TL = TL_NFDropDown.Text
             End If
 
             RefreshFieldState()
@@ -292,19 +292,19 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same routing as OnNumericFormatOneChanged, using FormatThreeItem.
+    ''' Same routing as OnNumericFormatOneChanged, using KryptonContextMenuItem4.
     ''' </summary>
-    Private Sub OnNumericFormatFourChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormatThreeItem.Click
+    Private Sub OnNumericFormatFourChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem4.Click
         Try
-            If GetDropButton1.Focused Then
-                GetDropButton1.Text = FormatThreeItem.Text
-                SettingsAccess.GetSettings().NumericFormat_FB = GetDropButton1.Text
-            ElseIf GetDropButton3.Focused Then
-                GetDropButton3.Text = FormatThreeItem.Text
-                SettingsAccess.GetSettings().NumericFormat_NF = GetDropButton3.Text
-            ElseIf GetDropButton5.Focused Then
-                GetDropButton5.Text = FormatThreeItem.Text
-                SettingsAccess.GetSettings().NumericFormat_TL = GetDropButton5.Text
+            If FB_NFDropDown.Focused Then
+                FB_NFDropDown.Text = KryptonContextMenuItem4.Text
+                SettingsAccess.GetSettings().NumericFormat_FB = FB_NFDropDown.Text
+            ElseIf NF_NFDropDown.Focused Then
+                NF_NFDropDown.Text = KryptonContextMenuItem4.Text
+                SettingsAccess.GetSettings().NumericFormat_NF = NF_NFDropDown.Text
+            ElseIf TL_NFDropDown.Focused Then
+                TL_NFDropDown.Text = KryptonContextMenuItem4.Text
+                SettingsAccess.GetSettings().NumericFormat_TL = TL_NFDropDown.Text
             End If
 
             RefreshFieldState()
@@ -316,19 +316,19 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same routing as OnNumericFormatOneChanged, using FormatFourItem.
+    ''' Same routing as OnNumericFormatOneChanged, using KryptonContextMenuItem5.
     ''' </summary>
-    Private Sub OnNumericFormatFiveChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumberOneItem.Click
+    Private Sub OnNumericFormatFiveChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem5.Click
         Try
-            If GetDropButton1.Focused Then
-                GetDropButton1.Text = NumberOneItem.Text
-                SettingsAccess.GetSettings().NumericFormat_FB = GetDropButton1.Text
-            ElseIf GetDropButton3.Focused Then
-                GetDropButton3.Text = NumberOneItem.Text
-                SettingsAccess.GetSettings().NumericFormat_NF = GetDropButton3.Text
-            ElseIf GetDropButton5.Focused Then
-                GetDropButton5.Text = NumberOneItem.Text
-                SettingsAccess.GetSettings().NumericFormat_TL = GetDropButton5.Text
+            If FB_NFDropDown.Focused Then
+                FB_NFDropDown.Text = KryptonContextMenuItem5.Text
+                SettingsAccess.GetSettings().NumericFormat_FB = FB_NFDropDown.Text
+            ElseIf NF_NFDropDown.Focused Then
+                NF_NFDropDown.Text = KryptonContextMenuItem5.Text
+                SettingsAccess.GetSettings().NumericFormat_NF = NF_NFDropDown.Text
+            ElseIf TL_NFDropDown.Focused Then
+                TL_NFDropDown.Text = KryptonContextMenuItem5.Text
+                SettingsAccess.GetSettings().NumericFormat_TL = TL_NFDropDown.Text
             End If
 
             RefreshFieldState()
@@ -347,21 +347,21 @@ Partial Public Class DefaultForm
     ''' <summary>
     ''' Shared by the three decimal drop buttons, routed by focus like the format handlers. The
     ''' stored text later becomes the column index through Val, so the item text must start with a
-    ''' number in the range of TableFormulaModule.Labels.
+    ''' number in the range of OtherMacros.myNumFormatArray.
     ''' </summary>
-    Private Sub OnDecimalSettingOneChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TlItemOne.Click
+    Private Sub OnDecimalSettingOneChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem6.Click
         Try
-            If GetDropButton2.Focused Then
-                GetDropButton2.Text = TlItemOne.Text
-                SettingsAccess.GetSettings().DecimalSetting_FB = GetDropButton2.Text
+            If FB_DFDropDown.Focused Then
+                FB_DFDropDown.Text = KryptonContextMenuItem6.Text
+                SettingsAccess.GetSettings().DecimalSetting_FB = FB_DFDropDown.Text
 
-            ElseIf GetDropButton4.Focused Then
-                GetDropButton4.Text = TlItemOne.Text
-                SettingsAccess.GetSettings().DecimalSetting_NF = GetDropButton4.Text
+            ElseIf NF_DFDropDown.Focused Then
+                NF_DFDropDown.Text = KryptonContextMenuItem6.Text
+                SettingsAccess.GetSettings().DecimalSetting_NF = NF_DFDropDown.Text
 
-            ElseIf GetDropButton6.Focused Then
-                GetDropButton6.Text = TlItemOne.Text
-                SettingsAccess.GetSettings().DecimalSetting_TL = GetDropButton6.Text
+            ElseIf TL_DFDropDown.Focused Then
+                TL_DFDropDown.Text = KryptonContextMenuItem6.Text
+                SettingsAccess.GetSettings().DecimalSetting_TL = TL_DFDropDown.Text
 
             End If
             ' Runs after the new text is set, so the preview lookup uses the new column.
@@ -374,21 +374,21 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same routing as OnDecimalSettingOneChanged, using TlItemTwo.
+    ''' Same routing as OnDecimalSettingOneChanged, using KryptonContextMenuItem7.
     ''' </summary>
-    Private Sub OnDecimalSettingTwoChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TlItemTwo.Click
+    Private Sub OnDecimalSettingTwoChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem7.Click
         Try
-            If GetDropButton2.Focused Then
-                GetDropButton2.Text = TlItemTwo.Text
-                SettingsAccess.GetSettings().DecimalSetting_FB = GetDropButton2.Text
+            If FB_DFDropDown.Focused Then
+                FB_DFDropDown.Text = KryptonContextMenuItem7.Text
+                SettingsAccess.GetSettings().DecimalSetting_FB = FB_DFDropDown.Text
 
-            ElseIf GetDropButton4.Focused Then
-                GetDropButton4.Text = TlItemTwo.Text
-                SettingsAccess.GetSettings().DecimalSetting_NF = GetDropButton4.Text
+            ElseIf NF_DFDropDown.Focused Then
+                NF_DFDropDown.Text = KryptonContextMenuItem7.Text
+                SettingsAccess.GetSettings().DecimalSetting_NF = NF_DFDropDown.Text
 
-            ElseIf GetDropButton6.Focused Then
-                GetDropButton6.Text = TlItemTwo.Text
-                SettingsAccess.GetSettings().DecimalSetting_TL = GetDropButton6.Text
+            ElseIf TL_DFDropDown.Focused Then
+                TL_DFDropDown.Text = KryptonContextMenuItem7.Text
+                SettingsAccess.GetSettings().DecimalSetting_TL = TL_DFDropDown.Text
 
             End If
             RefreshFieldState()
@@ -400,21 +400,21 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same routing as OnDecimalSettingOneChanged, using TlItemThree.
+    ''' Same routing as OnDecimalSettingOneChanged, using KryptonContextMenuItem8.
     ''' </summary>
-    Private Sub OnDecimalSettingThreeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TlItemThree.Click
+    Private Sub OnDecimalSettingThreeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem8.Click
         Try
-            If GetDropButton2.Focused Then
-                GetDropButton2.Text = TlItemThree.Text
-                SettingsAccess.GetSettings().DecimalSetting_FB = GetDropButton2.Text
+            If FB_DFDropDown.Focused Then
+                FB_DFDropDown.Text = KryptonContextMenuItem8.Text
+                SettingsAccess.GetSettings().DecimalSetting_FB = FB_DFDropDown.Text
 
-            ElseIf GetDropButton4.Focused Then
-                GetDropButton4.Text = TlItemThree.Text
-                SettingsAccess.GetSettings().DecimalSetting_NF = GetDropButton4.Text
+            ElseIf NF_DFDropDown.Focused Then
+                NF_DFDropDown.Text = KryptonContextMenuItem8.Text
+                SettingsAccess.GetSettings().DecimalSetting_NF = NF_DFDropDown.Text
 
-            ElseIf GetDropButton6.Focused Then
-                GetDropButton6.Text = TlItemThree.Text
-                SettingsAccess.GetSettings().DecimalSetting_TL = GetDropButton6.Text
+            ElseIf TL_DFDropDown.Focused Then
+                TL_DFDropDown.Text = KryptonContextMenuItem8.Text
+                SettingsAccess.GetSettings().DecimalSetting_TL = TL_DFDropDown.Text
 
             End If
             RefreshFieldState()
@@ -426,21 +426,21 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same routing as OnDecimalSettingOneChanged, using TlItemFour.
+    ''' Same routing as OnDecimalSettingOneChanged, using KryptonContextMenuItem9.
     ''' </summary>
-    Private Sub OnDecimalSettingFourChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TlItemFour.Click
+    Private Sub OnDecimalSettingFourChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem9.Click
         Try
-            If GetDropButton2.Focused Then
-                GetDropButton2.Text = TlItemFour.Text
-                SettingsAccess.GetSettings().DecimalSetting_FB = GetDropButton2.Text
+            If FB_DFDropDown.Focused Then
+                FB_DFDropDown.Text = KryptonContextMenuItem9.Text
+                SettingsAccess.GetSettings().DecimalSetting_FB = FB_DFDropDown.Text
 
-            ElseIf GetDropButton4.Focused Then
-                GetDropButton4.Text = TlItemFour.Text
-                SettingsAccess.GetSettings().DecimalSetting_NF = GetDropButton4.Text
+            ElseIf NF_DFDropDown.Focused Then
+                NF_DFDropDown.Text = KryptonContextMenuItem9.Text
+                SettingsAccess.GetSettings().DecimalSetting_NF = NF_DFDropDown.Text
 
-            ElseIf GetDropButton6.Focused Then
-                GetDropButton6.Text = TlItemFour.Text
-                SettingsAccess.GetSettings().DecimalSetting_TL = GetDropButton6.Text
+            ElseIf TL_DFDropDown.Focused Then
+                TL_DFDropDown.Text = KryptonContextMenuItem9.Text
+                SettingsAccess.GetSettings().DecimalSetting_TL = TL_DFDropDown.Text
 
             End If
             RefreshFieldState()
@@ -452,21 +452,21 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same routing as OnDecimalSettingOneChanged, using AppearanceOffItem.
+    ''' Same routing as OnDecimalSettingOneChanged, using KryptonContextMenuItem10.
     ''' </summary>
-    Private Sub OnDecimalSettingFiveChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AppearanceOffItem.Click
+    Private Sub OnDecimalSettingFiveChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem10.Click
         Try
-            If GetDropButton2.Focused Then
-                GetDropButton2.Text = AppearanceOffItem.Text
-                SettingsAccess.GetSettings().DecimalSetting_FB = GetDropButton2.Text
+            If FB_DFDropDown.Focused Then
+                FB_DFDropDown.Text = KryptonContextMenuItem10.Text
+                SettingsAccess.GetSettings().DecimalSetting_FB = FB_DFDropDown.Text
 
-            ElseIf GetDropButton4.Focused Then
-                GetDropButton4.Text = AppearanceOffItem.Text
-                SettingsAccess.GetSettings().DecimalSetting_NF = GetDropButton4.Text
+            ElseIf NF_DFDropDown.Focused Then
+                NF_DFDropDown.Text = KryptonContextMenuItem10.Text
+                SettingsAccess.GetSettings().DecimalSetting_NF = NF_DFDropDown.Text
 
-            ElseIf GetDropButton6.Focused Then
-                GetDropButton6.Text = AppearanceOffItem.Text
-                SettingsAccess.GetSettings().DecimalSetting_TL = GetDropButton6.Text
+            ElseIf TL_DFDropDown.Focused Then
+                TL_DFDropDown.Text = KryptonContextMenuItem10.Text
+                SettingsAccess.GetSettings().DecimalSetting_TL = TL_DFDropDown.Text
 
             End If
             RefreshFieldState()
@@ -478,21 +478,21 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same routing as OnDecimalSettingOneChanged, using ItemFive.
+    ''' Same routing as OnDecimalSettingOneChanged, using KryptonContextMenuItem11.
     ''' </summary>
-    Private Sub OnDecimalSettingSixChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemFive.Click
+    Private Sub OnDecimalSettingSixChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem11.Click
         Try
-            If GetDropButton2.Focused Then
-                GetDropButton2.Text = ItemFive.Text
-                SettingsAccess.GetSettings().DecimalSetting_FB = GetDropButton2.Text
+            If FB_DFDropDown.Focused Then
+                FB_DFDropDown.Text = KryptonContextMenuItem11.Text
+                SettingsAccess.GetSettings().DecimalSetting_FB = FB_DFDropDown.Text
 
-            ElseIf GetDropButton4.Focused Then
-                GetDropButton4.Text = ItemFive.Text
-                SettingsAccess.GetSettings().DecimalSetting_NF = GetDropButton4.Text
+            ElseIf NF_DFDropDown.Focused Then
+                NF_DFDropDown.Text = KryptonContextMenuItem11.Text
+                SettingsAccess.GetSettings().DecimalSetting_NF = NF_DFDropDown.Text
 
-            ElseIf GetDropButton6.Focused Then
-                GetDropButton6.Text = ItemFive.Text
-                SettingsAccess.GetSettings().DecimalSetting_TL = GetDropButton6.Text
+            ElseIf TL_DFDropDown.Focused Then
+                TL_DFDropDown.Text = KryptonContextMenuItem11.Text
+                SettingsAccess.GetSettings().DecimalSetting_TL = TL_DFDropDown.Text
 
             End If
             RefreshFieldState()
@@ -504,21 +504,21 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same routing as OnDecimalSettingOneChanged, using ItemSix.
+    ''' Same routing as OnDecimalSettingOneChanged, using KryptonContextMenuItem12.
     ''' </summary>
-    Private Sub OnDecimalSettingSevenChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemSix.Click
+    Private Sub OnDecimalSettingSevenChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem12.Click
         Try
-            If GetDropButton2.Focused Then
-                GetDropButton2.Text = ItemSix.Text
-                SettingsAccess.GetSettings().DecimalSetting_FB = GetDropButton2.Text
+            If FB_DFDropDown.Focused Then
+                FB_DFDropDown.Text = KryptonContextMenuItem12.Text
+                SettingsAccess.GetSettings().DecimalSetting_FB = FB_DFDropDown.Text
 
-            ElseIf GetDropButton4.Focused Then
-                GetDropButton4.Text = ItemSix.Text
-                SettingsAccess.GetSettings().DecimalSetting_NF = GetDropButton4.Text
+            ElseIf NF_DFDropDown.Focused Then
+                NF_DFDropDown.Text = KryptonContextMenuItem12.Text
+                SettingsAccess.GetSettings().DecimalSetting_NF = NF_DFDropDown.Text
 
-            ElseIf GetDropButton6.Focused Then
-                GetDropButton6.Text = ItemSix.Text
-                SettingsAccess.GetSettings().DecimalSetting_TL = GetDropButton6.Text
+            ElseIf TL_DFDropDown.Focused Then
+                TL_DFDropDown.Text = KryptonContextMenuItem12.Text
+                SettingsAccess.GetSettings().DecimalSetting_TL = TL_DFDropDown.Text
 
             End If
             RefreshFieldState()
@@ -538,13 +538,13 @@ Partial Public Class DefaultForm
 #Region "Appearance SubMenu Events"
 
     ''' <summary>
-    ''' Copies the menu item's text onto GetDropButton7 before applying it, because
+    ''' Copies the menu item's text onto FADropDown before applying it, because
     ''' ApplyFormAppearance picks the theme from that text. The item text must match one of its
     ''' decoded names.
     ''' </summary>
-    Private Sub OnAppearanceOneChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemFourteen.Click
+    Private Sub OnAppearanceOneChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem13.Click
         Try
-            GetDropButton7.Text = ItemFourteen.Text
+            FADropDown.Text = KryptonContextMenuItem13.Text
             ApplyFormAppearance()
         Catch ex As Exception
 
@@ -553,11 +553,11 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same as OnAppearanceOneChanged, using ItemSeven.
+    ''' Same as OnAppearanceOneChanged, using KryptonContextMenuItem14.
     ''' </summary>
-    Private Sub OnAppearanceTwoChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemSeven.Click
+    Private Sub OnAppearanceTwoChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem14.Click
         Try
-            GetDropButton7.Text = ItemSeven.Text
+            FADropDown.Text = KryptonContextMenuItem14.Text
             ApplyFormAppearance()
         Catch ex As Exception
 
@@ -566,11 +566,11 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same as OnAppearanceOneChanged, using ItemEight.
+    ''' Same as OnAppearanceOneChanged, using KryptonContextMenuItem15.
     ''' </summary>
-    Private Sub OnAppearanceThreeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemEight.Click
+    Private Sub OnAppearanceThreeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem15.Click
         Try
-            GetDropButton7.Text = ItemEight.Text
+            FADropDown.Text = KryptonContextMenuItem15.Text
             ApplyFormAppearance()
         Catch ex As Exception
 
@@ -579,11 +579,11 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' Same as OnAppearanceOneChanged, using ItemNine.
+    ''' Same as OnAppearanceOneChanged, using KryptonContextMenuItem16.
     ''' </summary>
-    Private Sub OnAppearanceFourChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemNine.Click
+    Private Sub OnAppearanceFourChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem16.Click
         Try
-            GetDropButton7.Text = ItemNine.Text
+            FADropDown.Text = KryptonContextMenuItem16.Text
             ApplyFormAppearance()
         Catch ex As Exception
 

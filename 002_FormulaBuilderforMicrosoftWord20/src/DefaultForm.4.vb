@@ -8,40 +8,40 @@ Partial Public Class DefaultForm
 #Region " Back Color "
 
     ''' <summary>
-    ''' Each of these four handlers copies one menu item's caption into GetDropButton7 and reapplies
-    ''' the appearance. The pairing is not sequential: First uses ItemEleven, Second ItemTen, Third
-    ''' ItemTwelve and Fourth ItemThirteen.
+    ''' Each of these four handlers copies one menu item's caption into FADropDown and reapplies
+    ''' the appearance. The pairing is not sequential: First uses KryptonContextMenuItem17, Second
+    ''' KryptonContextMenuItem20, Third KryptonContextMenuItem21 and Fourth KryptonContextMenuItem22.
     ''' </summary>
-    Private Sub CopyFirstFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemEleven.Click
+    Private Sub CopyFirstFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem17.Click
         Try
-            Me.GetDropButton7.Text = Me.ItemEleven.Text
+            Me.FADropDown.Text = Me.KryptonContextMenuItem17.Text
             ApplyFormAppearance()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
         End Try
     End Sub
 
-    Private Sub CopySecondFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemTen.Click
+    Private Sub CopySecondFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem20.Click
         Try
-            Me.GetDropButton7.Text = Me.ItemTen.Text
+            Me.FADropDown.Text = Me.KryptonContextMenuItem20.Text
             ApplyFormAppearance()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
         End Try
     End Sub
 
-    Private Sub CopyThirdFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemTwelve.Click
+    Private Sub CopyThirdFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem21.Click
         Try
-            Me.GetDropButton7.Text = Me.ItemTwelve.Text
+            Me.FADropDown.Text = Me.KryptonContextMenuItem21.Text
             ApplyFormAppearance()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
         End Try
     End Sub
 
-    Private Sub CopyFourthFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemThirteen.Click
+    Private Sub CopyFourthFormatText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonContextMenuItem22.Click
         Try
-            Me.GetDropButton7.Text = Me.ItemThirteen.Text
+            Me.FADropDown.Text = Me.KryptonContextMenuItem22.Text
             ApplyFormAppearance()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
@@ -56,7 +56,7 @@ Partial Public Class DefaultForm
     ''' This sets FB_Q1 in memory only. No Save() runs here, so the flag is persisted only when a
     ''' later handler calls Save().
     ''' </summary>
-    Private Sub EnableFbQuestionOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton2.Click
+    Private Sub EnableFbQuestionOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FB_CA_Radio_T.Click
         Try
             SettingsAccess.GetSettings().FB_Q1 = True
         Catch ex As Exception
@@ -64,7 +64,7 @@ Partial Public Class DefaultForm
         End Try
     End Sub
 
-    Private Sub DisableFbQuestionOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton1.Click
+    Private Sub DisableFbQuestionOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FB_CA_Radio_F.Click
         Try
             SettingsAccess.GetSettings().FB_Q1 = False
         Catch ex As Exception
@@ -81,22 +81,22 @@ Partial Public Class DefaultForm
     ''' True. Each default goes into the control first and is then read back from it, so the saved
     ''' setting always matches the displayed text.
     ''' </summary>
-    Private Sub ApplyFbDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton4.Click
+    Private Sub ApplyFbDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FB_Radio_T.Click
         Try
-            Me.GetDropButton1.Text = cn.Base_Settings_Label_DecimalNumberFormat
-            SettingsAccess.GetSettings().NumericFormat_FB = Me.GetDropButton1.Text
-            Me.GetDropButton1.Enabled = False
-            Me.GetDropButton2.Text = cn.Base_Settings_HeadingTabLabel_Period
-            SettingsAccess.GetSettings().DecimalSetting_FB = Me.GetDropButton2.Text
-            Me.GetDropButton2.Enabled = False
-            Me.GetTextBox6.Text = cn.Base_Settings_Label_NumericString
-            SettingsAccess.GetSettings().NumericString_FB = Me.GetTextBox6.Text
-            Me.GetTextBox6.Enabled = False
+            Me.FB_NFDropDown.Text = cn.Base_Settings_Label_DecimalNumberFormat
+            SettingsAccess.GetSettings().NumericFormat_FB = Me.FB_NFDropDown.Text
+            Me.FB_NFDropDown.Enabled = False
+            Me.FB_DFDropDown.Text = cn.Base_Settings_HeadingTabLabel_Period
+            SettingsAccess.GetSettings().DecimalSetting_FB = Me.FB_DFDropDown.Text
+            Me.FB_DFDropDown.Enabled = False
+            Me.FB_TextBox.Text = cn.Base_Settings_Label_NumericString
+            SettingsAccess.GetSettings().NumericString_FB = Me.FB_TextBox.Text
+            Me.FB_TextBox.Enabled = False
             ' The decimal separator picker and its label stay visible under defaults, because the
             ' default format is not the SetString format.
-            Me.GetDropButton2.Visible = True
-            Me.GetLabel2.Visible = True
-            Me.GetTextBox6.Enabled = False
+            Me.FB_DFDropDown.Visible = True
+            Me.FB_DF_Label.Visible = True
+            Me.FB_TextBox.Enabled = False
             SettingsAccess.GetSettings().FB_Q2 = True
             ' Save() comes after every field and the flag are set, so all of them are persisted
             ' together. If an earlier line throws, nothing is saved.
@@ -109,24 +109,24 @@ Partial Public Class DefaultForm
     ''' <summary>
     ''' This reloads the last saved FB values and unlocks the controls.
     ''' </summary>
-    Private Sub RestoreFbSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton3.Click
+    Private Sub RestoreFbSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FB_Radio_F.Click
         Try
-            Me.GetDropButton1.Text = SettingsAccess.GetSettings().NumericFormat_FB
-            Me.GetDropButton1.Enabled = True
-            Me.GetDropButton2.Text = SettingsAccess.GetSettings().DecimalSetting_FB
-            Me.GetDropButton2.Enabled = True
-            Me.GetTextBox6.Text = SettingsAccess.GetSettings().NumericString_FB
+            Me.FB_NFDropDown.Text = SettingsAccess.GetSettings().NumericFormat_FB
+            Me.FB_NFDropDown.Enabled = True
+            Me.FB_DFDropDown.Text = SettingsAccess.GetSettings().DecimalSetting_FB
+            Me.FB_DFDropDown.Enabled = True
+            Me.FB_TextBox.Text = SettingsAccess.GetSettings().NumericString_FB
             ' This is an exact text match against SetString. When it matches, the custom numeric
             ' string replaces the separator choice, so the separator is hidden and the text box
             ' becomes editable. Any other format does the reverse.
-            If GetDropButton1.Text = cn.Base_Settings_Label_SetString Then
-                Me.GetDropButton2.Visible = False
-                Me.GetLabel2.Visible = False
-                Me.GetTextBox6.Enabled = True
+            If FB_NFDropDown.Text = cn.Base_Settings_Label_SetString Then
+                Me.FB_DFDropDown.Visible = False
+                Me.FB_DF_Label.Visible = False
+                Me.FB_TextBox.Enabled = True
             Else
-                Me.GetDropButton2.Visible = True
-                Me.GetLabel2.Visible = True
-                Me.GetTextBox6.Enabled = False
+                Me.FB_DFDropDown.Visible = True
+                Me.FB_DF_Label.Visible = True
+                Me.FB_TextBox.Enabled = False
             End If
             SettingsAccess.GetSettings().FB_Q2 = False
             SettingsAccess.GetSettings().Save()
@@ -142,9 +142,9 @@ Partial Public Class DefaultForm
     ''' <summary>
     ''' This saves on every raised event, so each edit of the text box writes settings at once.
     ''' </summary>
-    Private Sub SaveFbNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetTextBox6.TextChanged
+    Private Sub SaveFbNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FB_TextBox.TextChanged
         Try
-            SettingsAccess.GetSettings().NumericString_FB = Me.GetTextBox6.Text
+            SettingsAccess.GetSettings().NumericString_FB = Me.FB_TextBox.Text
             SettingsAccess.GetSettings().Save()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
@@ -157,22 +157,22 @@ Partial Public Class DefaultForm
 
     ''' <summary>
     ''' This follows the same pattern as the FB defaults, but for the NF fields, the
-    ''' GetDropButton3/4 controls, GetTextBox5 and the NF_Q1 flag.
+    ''' NF_NFDropDown and NF_DFDropDown controls, NF_TextBox and the NF_Q1 flag.
     ''' </summary>
-    Private Sub ApplyNfDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton6.Click
+    Private Sub ApplyNfDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NF_Radio_T.Click
         Try
-            Me.GetDropButton3.Text = cn.Base_Settings_Label_DecimalNumberFormat
-            SettingsAccess.GetSettings().NumericFormat_NF = Me.GetDropButton3.Text
-            Me.GetDropButton3.Enabled = False
-            Me.GetDropButton4.Text = cn.Base_Settings_HeadingTabLabel_Period
-            SettingsAccess.GetSettings().DecimalSetting_NF = Me.GetDropButton4.Text
-            Me.GetDropButton4.Enabled = False
-            Me.GetTextBox5.Text = cn.Base_Settings_Label_NumericString
-            SettingsAccess.GetSettings().NumericString_NF = Me.GetTextBox5.Text
-            Me.GetTextBox5.Enabled = False
-            Me.GetDropButton4.Visible = True
-            Me.GetLabel4.Visible = True
-            Me.GetTextBox5.Enabled = False
+            Me.NF_NFDropDown.Text = cn.Base_Settings_Label_DecimalNumberFormat
+            SettingsAccess.GetSettings().NumericFormat_NF = Me.NF_NFDropDown.Text
+            Me.NF_NFDropDown.Enabled = False
+            Me.NF_DFDropDown.Text = cn.Base_Settings_HeadingTabLabel_Period
+            SettingsAccess.GetSettings().DecimalSetting_NF = Me.NF_DFDropDown.Text
+            Me.NF_DFDropDown.Enabled = False
+            Me.NF_TextBox.Text = cn.Base_Settings_Label_NumericString
+            SettingsAccess.GetSettings().NumericString_NF = Me.NF_TextBox.Text
+            Me.NF_TextBox.Enabled = False
+            Me.NF_DFDropDown.Visible = True
+            Me.NF_DF_Label.Visible = True
+            Me.NF_TextBox.Enabled = False
             SettingsAccess.GetSettings().NF_Q1 = True
             SettingsAccess.GetSettings().Save()
         Catch ex As Exception
@@ -181,24 +181,24 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' This mirrors the FB restore. SetString hides GetDropButton4 and GetLabel4 and enables
-    ''' GetTextBox5.
+    ''' This mirrors the FB restore. SetString hides NF_DFDropDown and NF_DF_Label and enables
+    ''' NF_TextBox.
     ''' </summary>
-    Private Sub RestoreNfSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton5.Click
+    Private Sub RestoreNfSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NF_Radio_F.Click
         Try
-            Me.GetDropButton3.Text = SettingsAccess.GetSettings().NumericFormat_NF
-            Me.GetDropButton3.Enabled = True
-            Me.GetDropButton4.Text = SettingsAccess.GetSettings().DecimalSetting_NF
-            Me.GetDropButton4.Enabled = True
-            Me.GetTextBox5.Text = SettingsAccess.GetSettings().NumericString_NF
-            If Me.GetDropButton3.Text = cn.Base_Settings_Label_SetString Then
-                Me.GetDropButton4.Visible = False
-                Me.GetLabel4.Visible = False
-                Me.GetTextBox5.Enabled = True
+            Me.NF_NFDropDown.Text = SettingsAccess.GetSettings().NumericFormat_NF
+            Me.NF_NFDropDown.Enabled = True
+            Me.NF_DFDropDown.Text = SettingsAccess.GetSettings().DecimalSetting_NF
+            Me.NF_DFDropDown.Enabled = True
+            Me.NF_TextBox.Text = SettingsAccess.GetSettings().NumericString_NF
+            If Me.NF_NFDropDown.Text = cn.Base_Settings_Label_SetString Then
+                Me.NF_DFDropDown.Visible = False
+                Me.NF_DF_Label.Visible = False
+                Me.NF_TextBox.Enabled = True
             Else
-                Me.GetDropButton4.Visible = True
-                Me.GetLabel4.Visible = True
-                Me.GetTextBox5.Enabled = False
+                Me.NF_DFDropDown.Visible = True
+                Me.NF_DF_Label.Visible = True
+                Me.NF_TextBox.Enabled = False
             End If
             SettingsAccess.GetSettings().NF_Q1 = False
             SettingsAccess.GetSettings().Save()
@@ -211,9 +211,9 @@ Partial Public Class DefaultForm
 
 #Region " Number Format TextBox "
 
-    Private Sub SaveNfNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetTextBox5.TextChanged
+    Private Sub SaveNfNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NF_TextBox.TextChanged
         Try
-            SettingsAccess.GetSettings().NumericString_NF = Me.GetTextBox5.Text
+            SettingsAccess.GetSettings().NumericString_NF = Me.NF_TextBox.Text
             SettingsAccess.GetSettings().Save()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
@@ -227,20 +227,20 @@ Partial Public Class DefaultForm
     ''' <summary>
     ''' This follows the same pattern for the total-row fields. The flag here is TL_Q1.
     ''' </summary>
-    Private Sub ApplyTlDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton8.Click
+    Private Sub ApplyTlDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TL_Radio_T.Click
         Try
-            Me.GetDropButton5.Text = cn.Base_Settings_Label_DecimalNumberFormat
-            SettingsAccess.GetSettings().NumericFormat_TL = Me.GetDropButton5.Text
-            Me.GetDropButton5.Enabled = False
-            Me.GetDropButton6.Text = cn.Base_Settings_HeadingTabLabel_Period
-            SettingsAccess.GetSettings().DecimalSetting_TL = Me.GetDropButton6.Text
-            Me.GetDropButton6.Enabled = False
-            Me.GetTextBox4.Text = cn.Base_Settings_Label_NumericString
-            SettingsAccess.GetSettings().NumericString_TL = Me.GetTextBox4.Text
-            Me.GetTextBox4.Enabled = False
-            Me.GetDropButton6.Visible = True
-            Me.GetLabel6.Visible = True
-            Me.GetTextBox4.Enabled = False
+            Me.TL_NFDropDown.Text = cn.Base_Settings_Label_DecimalNumberFormat
+            SettingsAccess.GetSettings().NumericFormat_TL = Me.TL_NFDropDown.Text
+            Me.TL_NFDropDown.Enabled = False
+            Me.TL_DFDropDown.Text = cn.Base_Settings_HeadingTabLabel_Period
+            SettingsAccess.GetSettings().DecimalSetting_TL = Me.TL_DFDropDown.Text
+            Me.TL_DFDropDown.Enabled = False
+            Me.TL_TextBox.Text = cn.Base_Settings_Label_NumericString
+            SettingsAccess.GetSettings().NumericString_TL = Me.TL_TextBox.Text
+            Me.TL_TextBox.Enabled = False
+            Me.TL_DFDropDown.Visible = True
+            Me.TL_DF_Label.Visible = True
+            Me.TL_TextBox.Enabled = False
             SettingsAccess.GetSettings().TL_Q1 = True
             SettingsAccess.GetSettings().Save()
         Catch ex As Exception
@@ -249,23 +249,23 @@ Partial Public Class DefaultForm
     End Sub
 
     ''' <summary>
-    ''' The SetString check on GetDropButton5 decides whether TL_NumericString_textBox is editable.
+    ''' The SetString check on TL_NFDropDown decides whether TL_TextBox is editable.
     ''' </summary>
-    Private Sub RestoreTlSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton7.Click
+    Private Sub RestoreTlSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TL_Radio_F.Click
         Try
-            Me.GetDropButton5.Text = SettingsAccess.GetSettings().NumericFormat_TL
-            Me.GetDropButton5.Enabled = True
-            Me.GetDropButton6.Text = SettingsAccess.GetSettings().DecimalSetting_TL
-            Me.GetDropButton6.Enabled = True
-            Me.GetTextBox4.Text = SettingsAccess.GetSettings().NumericString_TL
-            If Me.GetDropButton5.Text = cn.Base_Settings_Label_SetString Then
-                Me.GetDropButton6.Visible = False
-                Me.GetLabel6.Visible = False
-                Me.GetTextBox4.Enabled = True
+            Me.TL_NFDropDown.Text = SettingsAccess.GetSettings().NumericFormat_TL
+            Me.TL_NFDropDown.Enabled = True
+            Me.TL_DFDropDown.Text = SettingsAccess.GetSettings().DecimalSetting_TL
+            Me.TL_DFDropDown.Enabled = True
+            Me.TL_TextBox.Text = SettingsAccess.GetSettings().NumericString_TL
+            If Me.TL_NFDropDown.Text = cn.Base_Settings_Label_SetString Then
+                Me.TL_DFDropDown.Visible = False
+                Me.TL_DF_Label.Visible = False
+                Me.TL_TextBox.Enabled = True
             Else
-                Me.GetDropButton6.Visible = True
-                Me.GetLabel6.Visible = True
-                Me.GetTextBox4.Enabled = False
+                Me.TL_DFDropDown.Visible = True
+                Me.TL_DF_Label.Visible = True
+                Me.TL_TextBox.Enabled = False
             End If
             SettingsAccess.GetSettings().TL_Q1 = False
             SettingsAccess.GetSettings().Save()
@@ -278,9 +278,9 @@ Partial Public Class DefaultForm
 
 #Region " Total Rows Numeric String "
 
-    Private Sub SaveTlNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetTextBox4.TextChanged
+    Private Sub SaveTlNumericString(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TL_TextBox.TextChanged
         Try
-            SettingsAccess.GetSettings().NumericString_TL = Me.GetTextBox4.Text
+            SettingsAccess.GetSettings().NumericString_TL = Me.TL_TextBox.Text
             SettingsAccess.GetSettings().Save()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
@@ -295,22 +295,22 @@ Partial Public Class DefaultForm
     ''' The palette value depends only on LicenseModule.WordVersion, with 5 for "Navy" and 2 for
     ''' anything else. The dropdown is locked while FA_Q1 is True.
     ''' </summary>
-    Private Sub ApplyFormAppearance(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton10.Click
+    Private Sub ApplyFormAppearance(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FA_Radio_T.Click
         Try
             If StartUpModule.myWordVersion = "Navy" Then
                 SettingsAccess.GetSettings().FormAppearance = 5
-                Me.GetDropButton7.Text = cn.Base_Settings_Label_DefaultThemeLicenseMode
+                Me.FADropDown.Text = cn.Base_Settings_Label_DefaultThemeLicenseMode
             Else
                 SettingsAccess.GetSettings().FormAppearance = 2
-                Me.GetDropButton7.Text = cn.Base_Settings_Label_ProfessionalSystemThemeLicenseMode
+                Me.FADropDown.Text = cn.Base_Settings_Label_ProfessionalSystemThemeLicenseMode
             End If
-            SettingsAccess.GetSettings().FormAppearanceText = Me.GetDropButton7.Text
-            Me.GetDropButton7.Enabled = False
+            SettingsAccess.GetSettings().FormAppearanceText = Me.FADropDown.Text
+            Me.FADropDown.Enabled = False
             SettingsAccess.GetSettings().FA_Q1 = True
             SettingsAccess.GetSettings().Save()
             ' The palette is applied from the stored value after Save(), so the screen matches
             ' what was persisted.
-            Me.GetManager.GlobalPaletteMode = SettingsAccess.GetSettings().FormAppearance
+            Me.KryptonManager1.GlobalPaletteMode = SettingsAccess.GetSettings().FormAppearance
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
         End Try
@@ -320,12 +320,12 @@ Partial Public Class DefaultForm
     ''' This only unlocks the dropdown. FormAppearance is left unchanged, so the palette reapplied
     ''' here is the last saved one.
     ''' </summary>
-    Private Sub ResetFormAppearance(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetRadioButton9.Click
+    Private Sub ResetFormAppearance(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FA_Radio_F.Click
         Try
-            Me.GetDropButton7.Enabled = True
+            Me.FADropDown.Enabled = True
             SettingsAccess.GetSettings().FA_Q1 = False
             SettingsAccess.GetSettings().Save()
-            Me.GetManager.GlobalPaletteMode = SettingsAccess.GetSettings().FormAppearance
+            Me.KryptonManager1.GlobalPaletteMode = SettingsAccess.GetSettings().FormAppearance
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myErrMsgBoxTitle)
         End Try

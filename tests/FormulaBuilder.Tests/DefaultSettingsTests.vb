@@ -17,10 +17,10 @@ Public Class DefaultSettingsTests
             Dim form = OpenForm("DefaultForm")
             Assert.NotNull(form)
             ' The Numeric Formatter's group: use the settings below, then choose from its drop buttons.
-            Run(Sub() Find(Of RadioButton)(form, "rbtngdp_gift").PerformClick())
-            Dim dec = Choose(form, "Cbotbase", "TlItemThree")
-            Dim fmt = Choose(form, "Cbotgdp", "NumberOneItem")
-            Run(Sub() Find(Of TextBox)(form, "kryptonLabel6").Text = "#,##0.000")
+            Run(Sub() Find(Of RadioButton)(form, "NF_Radio_F").PerformClick())
+            Dim dec = Choose(form, "NF_DFDropDown", "KryptonContextMenuItem8")
+            Dim fmt = Choose(form, "NF_NFDropDown", "KryptonContextMenuItem5")
+            Run(Sub() Find(Of TextBox)(form, "NF_TextBox").Text = "#,##0.000")
             Dim s = Formula_Builder_for_Microsoft_Word_2007.MySettings.Default
             Assert.False(s.NF_Q1)
             Assert.Equal({fmt, dec, "#,##0.000"}, {s.NumericFormat_NF, s.DecimalSetting_NF, s.NumericString_NF})
