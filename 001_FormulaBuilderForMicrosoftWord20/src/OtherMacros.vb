@@ -859,7 +859,7 @@ TestCellLeft:
                 myFormat = My.Settings.NumericString_Menu
                 ' The format only adds the percent sign to the shown value, so the sum is scaled
                 ' here. For example, 0.125 with "0.0%" becomes 12.5 and shows as 12.5%.
-                If InStr(CType(myFormat, String), "%") <> 0 Then
+                If InStr(myFormat, "%") <> 0 Then
                     myFormula = myFormula & "*100"
                 End If
                 ' Bookmarks are looked up before the cell text is cleared, since clearing it can
@@ -990,7 +990,7 @@ TestCellLeft:
                     "(" & myLetterText & CStr(TitleRowNumber) & ":" & myLetterText2 & _
                     CStr(TitleRowNumber) & ")"
                 myFormat = My.Settings.NumericString_Menu
-                If InStr(CType(myFormat, String), "%") <> 0 Then
+                If InStr(myFormat, "%") <> 0 Then
                     myFormula = myFormula & "*100"
                 End If
                 CheckIfBookMarkExists()
