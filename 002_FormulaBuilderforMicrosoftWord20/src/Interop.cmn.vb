@@ -13,7 +13,7 @@ Module PictureConverter
     Private Const BitmapType As Int16 = 1, IconType As Int16 = 3
     Private ReadOnly HC As New HandleCollector(ResourceDecoder.DecryptString(708600628), 1000)
 #Region "Image Conversion"
-    Private Function ItIcon(ByVal ZeIcon As Icon) As stdole.IPictureDisp
+    Private Function CreatePictureFromIcon(ByVal ZeIcon As Icon) As stdole.IPictureDisp
         Dim ZePackage As New NativeStructs.IconPictureDesc(ZeIcon)
         Return OleCreatePictureIndirect(ZePackage, InterfaceGuid, True)
     End Function
