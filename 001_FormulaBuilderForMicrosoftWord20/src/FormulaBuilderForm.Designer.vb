@@ -360,7 +360,6 @@ Partial Class FormulaBuilderForm
         '
         'divideButton
         '
-        Me.divideButton.KryptonContextMenu = Nothing
         Me.divideButton.Location = New System.Drawing.Point(232, 189)
         Me.divideButton.Name = "divideButton"
         Me.divideButton.Size = New System.Drawing.Size(20, 20)

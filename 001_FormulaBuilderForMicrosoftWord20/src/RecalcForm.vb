@@ -106,7 +106,6 @@ Public Class RecalcForm
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Finally
             oWordApp.ScreenUpdating = True
         End Try
 
@@ -148,7 +147,6 @@ Public Class RecalcForm
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Finally
             oWordApp.ScreenUpdating = True
         End Try
 
