@@ -441,7 +441,7 @@ Public Class FormulaBuilderForm
                 If Me.WindowActive = False Then
                     Me.Focus()
                     FormulaWindowTextBox.Focus()
-                    FormulaWindowTextBox.SelectionStart = fRTSavedPosition + 1
+                    FormulaWindowTextBox.SelectionStart = fRTSavedPosition
                 End If
             Else
                 If Me.WindowActive = True Then
@@ -450,10 +450,10 @@ Public Class FormulaBuilderForm
             End If
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            fbApp.ScreenUpdating = True
             ' Any failure here stops Timer1 and closes the form.
             Timer1.Enabled = False
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            fbApp.ScreenUpdating = True
             Me.Close()
         End Try
     End Sub

@@ -430,12 +430,12 @@ Public Class FormulaBuilderForm
 
         Try
             If bFormUnderCursor Then
-                ' With the cursor over the form, focus returns to the formula box one past the
+                ' With the cursor over the form, focus returns to the formula box at the
                 ' stored caret position. When the cursor leaves, Word is reactivated.
                 If Me.WindowActive = False Then
                     Me.Focus()
                     FormulaTextBox.Focus()
-                    FormulaTextBox.SelectionStart = StoreFocusPosition + 1
+                    FormulaTextBox.SelectionStart = StoreFocusPosition
                 End If
             Else
                 If Me.WindowActive = True Then
@@ -444,10 +444,10 @@ Public Class FormulaBuilderForm
             End If
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, ResourceDecoder.DecryptString(708588028), MessageBoxButtons.OK, MessageBoxIcon.Error)
-            myApp.ScreenUpdating = True
             ' This is the only catch that closes the form, and it stops RefreshTimer first.
             RefreshTimer.Enabled = False
+            MessageBox.Show(ex.Message, ResourceDecoder.DecryptString(708588028), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            myApp.ScreenUpdating = True
             Me.Close()
         End Try
     End Sub

@@ -242,6 +242,36 @@ Public Class FormulaToolTests
         Assert.Single(Messages)
     End Sub
 
+    <Fact>
+    Public Sub FormulaBuilder_KeepsTheCaretWhereItWasLeftWhenThePointerComesBack()
+        Dim doc = Open(Numbers)
+        Run(Sub() Sel().SelectCell(doc.Tables(1), 2, 2))
+        Click("wdFormBuild")
+        Dim form = OpenForm("FormulaBuilderForm")
+        Press(form, "AddCellRefButton")
+        Press(form, "addButton")
+        Run(Sub() Sel().SelectCell(doc.Tables(1), 3, 3))
+        Press(form, "AddCellRefButton")
+        Dim box = Find(Of TextBox)(form, "FormulaWindowTextBox")
+        Dim pointer = Run(Function() Cursor.Position)
+        Try
+            ' The caret goes after "=B2" with the pointer away; the pointer then returns and rests
+            ' over the inactive form while its timer ticks.
+            Run(Sub()
+                    Cursor.Position = New Point(form.Right + 20, form.Bottom + 20)
+                    box.Focus()
+                    box.SelectionStart = 3
+                End Sub)
+            Run(Sub() Cursor.Position = New Point(form.Left + 20, form.Top + 40))
+            Threading.Thread.Sleep(500)
+            Assert.Equal("=B2+C3", Formula(form))
+            Assert.Equal(3, Run(Function() box.SelectionStart))
+        Finally
+            Run(Sub() Cursor.Position = pointer)
+        End Try
+        Assert.Empty(Messages)
+    End Sub
+
     Private Shared Function Formula(form As Form) As String
         Return Run(Function() Find(Of TextBox)(form, "FormulaWindowTextBox").Text)
     End Function
