@@ -431,11 +431,11 @@ Public Class NumericFormatForm
                 End If
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            myApplication.ScreenUpdating = True
-            ' The timer is stopped before closing so the error box is not raised again on every
+            ' The timer is stopped before the error box so the box is not raised again on every
             ' tick.
             Timer1.Enabled = False
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            myApplication.ScreenUpdating = True
             Me.Close()
         End Try
     End Sub

@@ -137,11 +137,11 @@ Partial Friend Class TableLinkForm
                 End If
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            objApplication.ScreenUpdating = True
-            ' The timer is stopped before closing so the error box is not raised again on the next
+            ' The timer is stopped before the error box so the box is not raised again on the next
             ' tick.
             TimerTL.Enabled = False
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            objApplication.ScreenUpdating = True
             Me.Close()
         End Try
 

@@ -480,12 +480,12 @@ Public Class NumericFormatForm
                 End If
             End If
         Catch ex As Exception
+            ' Stopping the timer before the error box keeps the same error from appearing again on
+            ' every tick.
+            Timer1.Enabled = False
             MessageBox.Show(ex.Message, ResourceDecoder.DecryptString(708588028), _
              MessageBoxButtons.OK, MessageBoxIcon.Error)
             objApplication.ScreenUpdating = True
-            ' Stopping the timer before closing keeps the same error from appearing again on every
-            ' tick.
-            Timer1.Enabled = False
             Me.Close()
         End Try
     End Sub

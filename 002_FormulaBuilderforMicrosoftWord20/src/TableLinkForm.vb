@@ -95,7 +95,7 @@ Partial Friend NotInheritable Class TableLinkForm
                 Me.TableNameTextBox.Enabled = False
             Else
                 ' TableStartCell is only set here. When the form opens outside a table it stays
-                ' Nothing, and both RefreshButton_Click and ResetTableName select it.
+                ' Nothing: RefreshButton_Click then returns at once, ResetTableName selects no cell.
                 TableStartCell = TableWordApplication.Selection.Cells(1)
                 RefreshButton_Click()
             End If
@@ -127,11 +127,11 @@ Partial Friend NotInheritable Class TableLinkForm
                 End If
             End If
         Catch myError As Exception
-            MessageBox.Show(myError.Message, "Formula Builder", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            TableWordApplication.ScreenUpdating = True
-            ' The timer is stopped before closing so a failure is not reported again on every
+            ' The timer is stopped before the error box so a failure is not reported again on every
             ' tick.
             TimerTL.Enabled = False
+            MessageBox.Show(myError.Message, "Formula Builder", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            TableWordApplication.ScreenUpdating = True
             Me.Close()
         End Try
     End Sub 'Keep TL form on TopMost
@@ -218,7 +218,8 @@ Partial Friend NotInheritable Class TableLinkForm
     Private Sub RefreshButton_Click() Handles RefreshButton.Click
         ' The start cell is selected before CaptureSingleCell, whose result is read from
         ' FormulaInserter._formulaReference. These two calls sit outside the Try, so their errors
-        ' reach the caller.
+        ' reach the caller. Opened outside a table there is no start cell and nothing to refresh.
+        If TableStartCell Is Nothing Then Exit Sub
         TableStartCell.Select()
         FormulaInserter.CaptureSingleCell()
         Try
